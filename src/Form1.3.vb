@@ -334,14 +334,14 @@ Partial Public Class Form1
         Dim AddMastRateInput As Integer = 0
 
         If AddSpellDmg.Text <> "" Then
-            ' Text is converted implicitly, so non-numeric input throws.
-            AddSPInput = Math.Round(AddSpellDmg.Text)
+            ' Non-numeric input makes CDec throw.
+            AddSPInput = Math.Round(CDec(AddSpellDmg.Text))
         End If
         If AddHitRate.Text <> "" Then
-            AddHitInput = Math.Round(AddHitRate.Text)
+            AddHitInput = Math.Round(CDec(AddHitRate.Text))
         End If
         If AddHasteRate.Text <> "" Then
-            AddHasteInput = Math.Round(AddHasteRate.Text)
+            AddHasteInput = Math.Round(CDec(AddHasteRate.Text))
         End If
         If AddCritPerc.Text <> "" Then
             ' 5 and Talent_Acuity are added only when AddCritPerc has text. With the box empty,
@@ -349,10 +349,10 @@ Partial Public Class Form1
             AddCritInput = CDec(AddCritPerc.Text) + 5 + CInt(Talent_Acuity.Text)
         End If
         If AddCritRate.Text <> "" Then
-            AddCritRateInput = Math.Round(AddCritRate.Text)
+            AddCritRateInput = Math.Round(CDec(AddCritRate.Text))
         End If
         If AddMastRate.Text <> "" Then
-            AddMastRateInput = Math.Round(AddMastRate.Text)
+            AddMastRateInput = Math.Round(CDec(AddMastRate.Text))
         End If
 
         Dim FlameTungDmg As Integer
@@ -365,7 +365,7 @@ Partial Public Class Form1
         If FlameTongueWeapon.Checked Then
             ' Each ElementalWeapons rank adds a fifth to the base value, so rank 2 multiplies it
             ' by 1.4.
-            FlameTongueTemp = Math.Round(Spells("FLT85") * (1 + Talent_ElementalWeapons.Text / 5), 0)
+            FlameTongueTemp = Math.Round(Variables.Spells("FLT85") * (1 + Talent_ElementalWeapons.Text / 5), 0)
             ' This 2 is added to the crit percent at the end, not to spell power.
             If GoFTWCheckBox.Checked Then FlameTungModifier = 2
         End If
