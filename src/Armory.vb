@@ -171,7 +171,7 @@ Public Module Armory
         End If
         AllItemsArray_Id(item.@id) = record
         AllItemsArray_Name(item.<name>.Value) = record
-        writeData("Data\gear.data", AllItemsArray_Name)
+        writeData("Data/gear.data", AllItemsArray_Name)
         Return record
     End Function
 
@@ -194,7 +194,7 @@ Public Module Armory
         End If
         GemHash_Id(gem.@id) = record
         GemHash_Name(gem.<name>.Value) = record
-        writeData("Data\gem.data", GemHash_Name)
+        writeData("Data/gem.data", GemHash_Name)
         Return record
     End Function
 
@@ -234,7 +234,7 @@ Public Module Armory
         SocketBonus_Id.Add(bonusId, record)
         If SocketBonus_Name.Contains(name) Then name &= " (" & bonusId & ")"
         SocketBonus_Name.Add(name, record)
-        writeData("Data\socketbonus.data", SocketBonus_Id)
+        writeData("Data/socketbonus.data", SocketBonus_Id)
     End Sub
 
     ''' <summary>

@@ -8,7 +8,7 @@ Module DataFiles
         ' therefore reset even after an error or a cancelled dialog.
         LoadDisable = True
         Try
-            Form1.LoadChar.InitialDirectory = My.Application.Info.DirectoryPath & "\Data\Characters\"
+            Form1.LoadChar.InitialDirectory = My.Application.Info.DirectoryPath & "/Data/Characters/"
             Dim result As DialogResult = Form1.LoadChar.ShowDialog
             If result = Windows.Forms.DialogResult.OK Then
                 ' State is cleared only once the user confirms a file; cancelling keeps the
@@ -314,7 +314,7 @@ Module DataFiles
         realm = Replace(realm, " ", "_")
         ' The path is relative to the current working directory, as in CheckDirs. The file name is
         ' the character name, a hyphen and the realm, for example Name-Two_Words.char.
-        Dim datafile As String = "Data\Characters\" & charname & "-" & realm & ".char"
+        Dim datafile As String = "Data/Characters/" & charname & "-" & realm & ".char"
         Dim buffer As String = ""
         ' The writer below opens the file in append mode, so an existing file is deleted first.
         ' Without this, each save would add a new copy after the old one. The loader would then
@@ -475,8 +475,8 @@ Module DataFiles
                 System.IO.Directory.CreateDirectory("Data")
             End If
 
-            If Not System.IO.Directory.Exists("Data\Characters") Then
-                System.IO.Directory.CreateDirectory("Data\Characters")
+            If Not System.IO.Directory.Exists("Data/Characters") Then
+                System.IO.Directory.CreateDirectory("Data/Characters")
             End If
         Catch ex As Exception
             MessageBox.Show("Unable to create Data directories: " & ex.Message)
@@ -512,8 +512,8 @@ Module DataFiles
     ''' </summary>
     Sub loadGearData()
         Try
-            If System.IO.File.Exists("Data\gear.data") Then
-                Dim data_lines As String() = System.IO.File.ReadAllLines("Data\gear.data")
+            If System.IO.File.Exists("Data/gear.data") Then
+                Dim data_lines As String() = System.IO.File.ReadAllLines("Data/gear.data")
                 For Each line As String In data_lines
                     Dim temp() = Split(line, ";")
                     If UBound(temp) > 0 Then
@@ -618,8 +618,8 @@ Module DataFiles
     Sub loadEnchantData()
         Dim cap As Integer = 0
         Try
-            If System.IO.File.Exists("Data\enchants.data") Then
-                Dim data_lines As String() = System.IO.File.ReadAllLines("Data\enchants.data")
+            If System.IO.File.Exists("Data/enchants.data") Then
+                Dim data_lines As String() = System.IO.File.ReadAllLines("Data/enchants.data")
                 For Each line As String In data_lines
                     Dim temp() = Split(line, ";")
                     If UBound(temp) > 0 Then
@@ -641,8 +641,8 @@ Module DataFiles
     End Sub
     Sub loadGemData()
         Try
-            If System.IO.File.Exists("Data\gem.data") Then
-                Dim data_lines As String() = System.IO.File.ReadAllLines("Data\gem.data")
+            If System.IO.File.Exists("Data/gem.data") Then
+                Dim data_lines As String() = System.IO.File.ReadAllLines("Data/gem.data")
                 For Each line As String In data_lines
                     Dim temp() = Split(line, ";")
                     If UBound(temp) > 0 Then
@@ -703,8 +703,8 @@ Module DataFiles
     Sub loadSocketBonusData()
         Try
             'bonus id;name;description;requres.data
-            If System.IO.File.Exists("Data\socketbonus.data") Then
-                Dim data_lines As String() = System.IO.File.ReadAllLines("Data\socketbonus.data")
+            If System.IO.File.Exists("Data/socketbonus.data") Then
+                Dim data_lines As String() = System.IO.File.ReadAllLines("Data/socketbonus.data")
                 For Each line As String In data_lines
                     Dim temp() = Split(line, ";")
                     ' The display key is the third field. A line with only two fields throws and

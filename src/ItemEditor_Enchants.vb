@@ -69,7 +69,7 @@ Public Class ItemEditor_Enchants
             EnchantHash_Id.Item(IDTextBox.Text) = gemData
 
             '   write the data to disk
-            Dim tw As New IO.StreamWriter("data\enchants.data", False)
+            Dim tw As New IO.StreamWriter("Data/enchants.data", False)
 
             '   cycle through the enchant hash
             For Each entry In EnchantHash_Name
@@ -99,7 +99,7 @@ Public Class ItemEditor_Enchants
             EnchantHash_Id.Remove(IDTextBox.Text)
 
             '   write the data to disk
-            Dim tw As New IO.StreamWriter("data\enchants.data", False)
+            Dim tw As New IO.StreamWriter("Data/enchants.data", False)
 
             '   cycle through the enchant hash
             For Each entry In EnchantHash_Name

@@ -39,7 +39,7 @@ Public Class ItemEditor_Gems
             GemHash_Id.Item(IDTextBox.Text) = gemstring
             ' This rewrites the whole file from GemHash_Name, so its line order follows Hashtable
             ' enumeration, not the sorted list.
-            Dim writer As New IO.StreamWriter("data\gem.data", False)
+            Dim writer As New IO.StreamWriter("Data/gem.data", False)
             For Each gem In GemHash_Name
                 writer.WriteLine(gem.value)
             Next
@@ -57,7 +57,7 @@ Public Class ItemEditor_Gems
         Try
             GemHash_Name.Remove(GemComboBox.Text)
             GemHash_Id.Remove(IDTextBox.Text)
-            Dim writer As New IO.StreamWriter("data\gem.data", False)
+            Dim writer As New IO.StreamWriter("Data/gem.data", False)
             For Each gem In GemHash_Name
                 writer.WriteLine(gem.value)
             Next

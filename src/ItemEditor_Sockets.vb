@@ -64,7 +64,7 @@ Public Class ItemEditor_Sockets
                 SocketBonus_Id(IDTextBox.Text) = strSocketBonusInfo
 
                 'save to file
-                writer = New StreamWriter("data\socketbonus.data", False)
+                writer = New StreamWriter("Data/socketbonus.data", False)
 
                 ' The file is rebuilt from the id dictionary, with one record per line and empty
                 ' records skipped. False overwrites the file instead of appending.
@@ -95,7 +95,7 @@ Public Class ItemEditor_Sockets
             SocketBonus_Id.Remove(IDTextBox.Text)
 
             'rewrite the file
-            writer = New StreamWriter("data\socketbonus.data", False)
+            writer = New StreamWriter("Data/socketbonus.data", False)
 
             ' The file is rebuilt from the remaining name entries.
             For Each objIsEnchant In SocketBonus_Name
