@@ -444,7 +444,8 @@ Partial Public Class Form1
     End Sub
     Private Sub TextboxTalentChanges(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles AddSpellDmg.TextChanged, AddHitRate.TextChanged, AddHasteRate.TextChanged, AddCritRate.TextChanged, AddMastRate.TextChanged, AddCritPerc.TextChanged, MailSpecialization.CheckedChanged, GoFTWCheckBox.CheckedChanged, _
-    FlameTongueWeapon.CheckedChanged, TotemicWrath.CheckedChanged
+    FlameTongueWeapon.CheckedChanged, TotemicWrath.CheckedChanged, RaceSelect.TextChanged, Talent_Acuity.TextChanged, _
+    Talent_ElementalPrecision.TextChanged, Talent_ElementalWeapons.TextChanged
 
         ' LoadDisable holds off recalculation while values are being filled in during a load.
         If Not LoadDisable Then

@@ -26,6 +26,8 @@ Partial Public Class Form1
             StoredDefYellowGem = SplitString(0)
             SplitString = Split(GemHash_Name.Item(DefMetaGem.Text), ";")
             StoredDefMetaGem = SplitString(0)
+            SplitString = Split(GemHash_Name.Item(DefPrisGem.Text), ";")
+            StoredDefPrisGem = SplitString(0)
             Dim form2 As New ItemComparison
             form2.ShowDialog(Me)
         End If

@@ -144,8 +144,8 @@ Public Class ItemEditor_Gear
     Private Sub GearEditCloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GearEditCloseButton.Click
         'close editor window
         If itemChanged Then
-            ' The global slot tables and main-window lists are cleared so loadGearData refills
-            ' them only from the rewritten file.
+            ' The global slot tables and main-window lists are cleared so that they hold the None
+            ' entries again and what loadGearData refills from the rewritten file.
             Call AllItemsArray_Id.Clear()
             Call AllItemsArray_Name.Clear()
             Call HeadArray.Clear()
@@ -181,6 +181,7 @@ Public Class ItemEditor_Gear
             Call Form1.BackCombo.Items.Clear()
             Call Form1.ChestCombo.Items.Clear()
             Call Form1.RelicCombo.Items.Clear()
+            DataFiles.NoneOption()
             DataFiles.loadGearData()
         End If
         Me.Close()

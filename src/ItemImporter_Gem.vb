@@ -84,7 +84,7 @@ Public Class ItemImporter_Gem
     End Sub
 
     Private Sub GemReimportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GemReimportButton.Click
-        ' The loop walks a copy because it removes from GemHash_Name; removing from a Hashtable
+        ' The loop walks a copy because the lookups change GemHash_Name; changing a Hashtable
         ' while enumerating it throws.
         Dim Temp As Hashtable = GemHash_Name.Clone
         Dim TempLi As IDictionaryEnumerator = Temp.GetEnumerator
@@ -97,11 +97,9 @@ Public Class ItemImporter_Gem
             Form1.TextBox1.AppendText("Attempting to reimport: " & vsplit(1) & " (ID:" & vsplit(0) & ")...")
             strItemInfo = ""
             Try
+                ' The lookup replaces the entry, so a failed lookup leaves it in place as the log
+                ' says.
                 strItemInfo = Armory.parseGemFromWowhead(CInt(vsplit(0)))
-                ' Removal happens only after the lookup returns, so a failed lookup leaves the
-                ' entry in place as the log says.
-                GemHash_Id.Remove(vsplit(0))
-                GemHash_Name.Remove(vsplit(1))
                 Form1.TextBox1.AppendText("Done." & vbCrLf)
             Catch ex As Exception
                 Form1.TextBox1.AppendText("Failed.  Preserving existing item." & vbCrLf)

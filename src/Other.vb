@@ -346,7 +346,9 @@ Public Module Other
                 nextActionTime = 0
             End If
 
-            If nextActionTime = 0 Then
+            ' A cast that completes on this tick, as it does with no latency, is credited before
+            ' the next one starts.
+            If nextActionTime = 0 And pendingSpell = 0 Then
                 ' Priority order: Flame Shock, Earth Shock, Unleash Elements, Lava Burst, Chain
                 ' Lightning, Lightning Bolt. Only the first branch whose conditions hold is taken,
                 ' and only while idle, so at most one action starts per tick. Flame Shock and
@@ -692,7 +694,9 @@ Public Module Other
                 nextActionTime = 0
             End If
 
-            If nextActionTime = 0 Then
+            ' A cast that completes on this tick, as it does with no latency, is credited before
+            ' the next one starts.
+            If nextActionTime = 0 And pendingSpell = 0 Then
                 ' In the model every cast must also finish by FightTime, so no partial cast is
                 ' credited.
                 If FSCheck = 1 And (FSAppliedTime = 0 Or FSAppliedTime + FStime <= spellTimePassed) And FSring = 0 And spellTimePassed + GCDcastTime <= FightTime Then

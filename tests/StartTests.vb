@@ -11,10 +11,38 @@ Public Class StartTests
                    Assert.Contains("Band of Storms", main.Finger2Combo.Items.Cast(Of String))
                    Assert.Contains("None", main.RelicCombo.Items.Cast(Of String))
                    Assert.Contains("Brilliant Cinder Stone", main.DefRedGem.Items.Cast(Of String))
-                   Assert.True(GemHash_Id.Contains("91007"))
+                   Assert.Contains("Chaotic Storm Diamond", main.DefMetaGem.Items.Cast(Of String))
                    Assert.True(EnchantHash_Name.Contains("Arcanum of the Storm"))
                    Assert.True(SocketBonus_Id.Contains("3601"))
                    Assert.Equal("US", main.ZoneSelect.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheAssemblysNameAndVersionAndOkClosesIt()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ui.Start()
+                   Dim about As AboutBox1 = Nothing
+                   Dim product As String = "", version As String = ""
+                   Ui.Answer = Sub(d)
+                                   about = d
+                                   product = about.LabelProductName.Text
+                                   version = about.LabelVersion.Text
+                                   about.OKButton.PerformClick()
+                               End Sub
+                   main.AboutToolStripMenuItem.PerformClick()
+                   Assert.Equal("Elemental2", product)
+                   Assert.Equal("Version " & GetType(Form1).Assembly.GetName.Version.ToString, version)
+                   Assert.False(about.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitClosesTheMainWindow()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ui.Start()
+                   main.ExitToolStripMenuItem.PerformClick()
+                   Assert.True(main.IsDisposed)
                End Sub)
     End Sub
 

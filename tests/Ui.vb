@@ -51,7 +51,9 @@ Public Module Ui
             Answered.Add(dialog)
             Dim text As FieldInfo = dialog.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
-            If Answer Is Nothing OrElse text IsNot Nothing Then dialog.Close() Else Answer(dialog)
+            ' Answered from the dialog's own loop, so that the timer goes on for the dialogs it opens.
+            Dim act As Action(Of Form) = If(Answer Is Nothing OrElse text IsNot Nothing, Sub(d) d.Close(), Answer)
+            dialog.BeginInvoke(act, dialog)
         Next
     End Sub
 
@@ -82,6 +84,21 @@ Public Module Ui
         Application.DoEvents()
         Return main
     End Function
+
+    ''' <summary>Points the item database and the Armory of both zones at the stand-ins in stubs/.</summary>
+    Public Sub UseStubs()
+        Dim stubs As String = New Uri(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "stubs")).AbsoluteUri
+        Armory.ItemDatabaseAddress = stubs & "/itemdb/{0}.xml"
+        Armory.ArmoryAddress("US") = stubs & "/armory/US/{1}/{0}.xml"
+        Armory.ArmoryAddress("EU") = stubs & "/armory/EU/{1}/{0}.xml"
+    End Sub
+
+    ''' <summary>Answers an open file dialog with this file, as a user types it and clicks Open.</summary>
+    Public Sub PickFile(ByVal dialog As FileDialog, ByVal file As String)
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = Path.GetFullPath(file)
+        CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+    End Sub
 
     ''' <summary>Lets the window work until the condition holds.</summary>
     Public Sub WaitFor(ByVal condition As Func(Of Boolean))

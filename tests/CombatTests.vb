@@ -1,0 +1,105 @@
+''' <summary>The Combat and Results tabs: Fire with the simulation and the model, the +20 stat weights, Clear.</summary>
+Public Class CombatTests
+
+    Private Shared Function Ready(ByVal model As Boolean) As Form1
+        Dim main As Form1 = Ui.Start()
+        main.RaceSelect.Text = "Orc"
+        main.Spells_LB.Checked = True
+        main.Spells_LvB.Checked = True
+        main.Spells_FS.Checked = True
+        main.doModel.Checked = model
+        Return main
+    End Function
+
+    Private Shared Sub Fire(ByVal main As Form1)
+        main.FireButton.PerformClick()
+        Ui.WaitFor(Function() main.FireButton.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub FireSimulationShowsDamageAndTheSpellLines()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ready(False)
+                   Fire(main)
+                   Assert.Contains("Shaman begins to cast Lightning Bolt", main.TextBox1.Text)
+                   Assert.Contains("Lightning Bolt Damage: ", main.TextBox1.Text)
+                   Assert.Contains("Lava Burst Crit Damage: ", main.TextBox1.Text)
+                   Assert.True(CDec(main.DPSforCycle.Text) > 0)
+                   Assert.Equal("Done.", main.SSLabel.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FireModelShowsDamageAndACompareBoxUpdatesOnTheNextRun()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ready(True)
+                   Fire(main)
+                   Assert.Contains("Total damage done: ", main.TextBox1.Text)
+                   Assert.Contains("Lava Burst Damage: ", main.TextBox1.Text)
+                   Dim first As Integer = CInt(main.DPSforCycle.Text)
+                   Assert.True(first > 0)
+                   Assert.Equal("", main.DiffDPSText.Text)
+                   main.AddSpellDmg.Text = "500"
+                   Fire(main)
+                   Assert.Equal(CInt(main.DPSforCycle.Text) - first, CInt(main.DiffDPSText.Text))
+                   Assert.True(CInt(main.DiffDPSText.Text) > 0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ModelCreditsEveryCastWithNoLatency()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ready(True)
+                   main.Spells_LvB.Checked = False
+                   main.Spells_FS.Checked = False
+                   Fire(main)
+                   ' Five minutes of two-second bolts, none lost to the next cast starting on the tick
+                   ' that the last one lands.
+                   Assert.Contains("Lightning Bolt damage done: ", main.TextBox1.Text)
+                   Assert.Contains(" - 149 bolts fired", main.TextBox1.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FireWithAMissingValueRunsNothing()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ready(True)
+                   main.FightLength.Text = ""
+                   Fire(main)
+                   main.FightLength.Text = "5"
+                   main.SpellPower.Text = ""
+                   Fire(main)
+                   Assert.Equal("", main.TextBox1.Text)
+                   Assert.Equal({"Enter some stats."}, Ui.Shown)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StatWeightsFillEachStatsDpsGain()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ready(True)
+                   Assert.False(main.TenBoxUpdate.Enabled)
+                   Fire(main)
+                   Dim spellPower As String = main.SpellPower.Text
+                   main.TenBoxUpdate.PerformClick()
+                   Ui.WaitFor(Function() main.TenBoxUpdate.Enabled)
+                   Assert.True(CInt(main.TenSPBox.Text) > 0)
+                   For Each box As TextBox In {main.TenHitBox, main.TenCritBox, main.TenHasteBox, main.TenMasteryBox}
+                       Assert.True(CInt(box.Text) >= 0)
+                   Next
+                   Assert.Equal(CInt(spellPower), StoredSpellDmg)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClearEmptiesTheResults()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ready(True)
+                   Fire(main)
+                   Assert.NotEqual("", main.TextBox1.Text)
+                   main.ClearButton.PerformClick()
+                   Assert.Equal("", main.TextBox1.Text)
+               End Sub)
+    End Sub
+
+End Class
