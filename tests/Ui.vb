@@ -32,7 +32,7 @@ Public Module Ui
                      End Try
                      done.Set()
                  End Sub)
-        If Not done.Wait(300000) Then Throw New TimeoutException("The UI thread did not finish.")
+        If Not done.Wait(120000) Then Throw New TimeoutException("The UI thread did not finish.")
         If failure IsNot Nothing Then Throw New Exception(failure.ToString, failure)
     End Sub
 
@@ -47,8 +47,10 @@ Public Module Ui
 
     Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToList
-            If dialog Is Elemental2.My.MyProject.Forms.Form1 OrElse Not dialog.Visible OrElse Answered.Contains(dialog) Then Continue For
+            If Not dialog.Modal OrElse Not dialog.Visible OrElse Answered.Contains(dialog) Then Continue For
             Answered.Add(dialog)
+            ' A dialog that closes may be shown again, as the open file dialog is.
+            AddHandler dialog.VisibleChanged, Sub() Answered.Remove(dialog)
             Dim text As FieldInfo = dialog.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Shown.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
             ' Answered from the dialog's own loop, so that the timer goes on for the dialogs it opens.
@@ -70,6 +72,7 @@ Public Module Ui
         Environment.CurrentDirectory = folder
         For Each field As FieldInfo In GetType(Variables).GetFields
             If TypeOf field.GetValue(Nothing) Is Hashtable Then DirectCast(field.GetValue(Nothing), Hashtable).Clear()
+            If field.Name.EndsWith("FromGear") Then field.SetValue(Nothing, 0)
         Next
         rawGear.Clear()
         PrevDPS = 0
@@ -98,6 +101,11 @@ Public Module Ui
         Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = Path.GetFullPath(file)
         CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+    End Sub
+
+    ''' <summary>Cancels an open file dialog, as a user clicks Cancel.</summary>
+    Public Sub CancelFile(ByVal dialog As FileDialog)
+        CType(GetType(FileDialog).GetField("cancelButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog), Button).PerformClick()
     End Sub
 
     ''' <summary>Lets the window work until the condition holds.</summary>
