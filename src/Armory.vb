@@ -155,24 +155,12 @@ Public Module Armory
         End Try
 
         Dim json As String = item.<jsonEquip>.Value
-        Dim record As String = item.<inventorySlot>.@id & ";" & item.@id & ";" & item.<name>.Value
-        For Each key As String In GearKeys
-            record &= ";" & equipValue(json, key)
-        Next
-        record &= ";" & item.<level>.Value
-
         Dim bonusId As String = equipValue(json, "socketbonus")
         If bonusId <> "0" And Not SocketBonus_Id.Contains(bonusId) Then
             addSocketBonus(bonusId, item.@id, item.<htmlTooltip>.Value)
         End If
-
-        If AllItemsArray_Id.Contains(item.@id) Then
-            AllItemsArray_Name.Remove(Split(AllItemsArray_Id(item.@id), ";")(2))
-        End If
-        AllItemsArray_Id(item.@id) = record
-        AllItemsArray_Name(item.<name>.Value) = record
-        writeData("Data/gear.data", AllItemsArray_Name)
-        Return record
+        Return storeRecord(item.<inventorySlot>.@id & ";" & item.@id & ";" & item.<name>.Value & ";" & _
+                           equipValues(json, GearKeys) & ";" & item.<level>.Value, AllItemsArray_Id, AllItemsArray_Name, 2, "Data/gear.data")
     End Function
 
     ''' <summary>
@@ -183,18 +171,21 @@ Public Module Armory
     ''' </summary>
     Public Function parseGemFromWowhead(ByVal id As Integer) As String
         Dim gem As XElement = fetchItem(CStr(id))
-        Dim json As String = gem.<jsonEquip>.Value
-        Dim record As String = gem.@id & ";" & gem.<name>.Value & ";" & gem.<subclass>.@id
-        For Each key As String In GemKeys
-            record &= ";" & equipValue(json, key)
-        Next
+        Return storeRecord(gem.@id & ";" & gem.<name>.Value & ";" & gem.<subclass>.@id & ";" & _
+                           equipValues(gem.<jsonEquip>.Value, GemKeys), GemHash_Id, GemHash_Name, 1, "Data/gem.data")
+    End Function
 
-        If GemHash_Id.Contains(gem.@id) Then
-            GemHash_Name.Remove(Split(GemHash_Id(gem.@id), ";")(1))
-        End If
-        GemHash_Id(gem.@id) = record
-        GemHash_Name(gem.<name>.Value) = record
-        writeData("Data/gem.data", GemHash_Name)
+    ''' <summary>
+    ''' Stores a record under its id, the field before its name, and its name, in place of the older
+    ''' record of that id, rewrites the data file from the name table as the editors do, and returns it.
+    ''' </summary>
+    Private Function storeRecord(ByVal record As String, ByVal ids As Hashtable, ByVal names As Hashtable, _
+                                 ByVal nameField As Integer, ByVal path As String) As String
+        Dim fields() As String = Split(record, ";")
+        If ids.Contains(fields(nameField - 1)) Then names.Remove(Split(ids(fields(nameField - 1)), ";")(nameField))
+        ids(fields(nameField - 1)) = record
+        names(fields(nameField)) = record
+        writeData(path, names)
         Return record
     End Function
 
@@ -215,6 +206,13 @@ Public Module Armory
         Dim found As Match = Regex.Match(json, """" & key & """:(-?\d+)")
         If found.Success Then Return found.Groups(1).Value
         Return "0"
+    End Function
+
+    ''' <summary>
+    ''' The numbers of these keys from the item's equip data, ";"-separated.
+    ''' </summary>
+    Private Function equipValues(ByVal json As String, ByVal keys() As String) As String
+        Return Join(keys.Select(Function(key) equipValue(json, key)).ToArray, ";")
     End Function
 
     ''' <summary>
