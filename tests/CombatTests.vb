@@ -26,6 +26,9 @@ Public Class CombatTests
                    Assert.Contains("Lava Burst Crit Damage: ", main.TextBox1.Text)
                    Assert.True(CDec(main.DPSforCycle.Text) > 0)
                    Assert.Equal("Done.", main.SSLabel.Text)
+                   ' With no latency every cast still lands: about one a 1.5 to 2 seconds of five minutes.
+                   Dim casts As Integer = CInt(main.TextBox1.Lines.First(Function(l) l.StartsWith("Total Spells: ")).Substring(14))
+                   Assert.InRange(casts, 150, 200)
                End Sub)
     End Sub
 
