@@ -342,8 +342,9 @@ Public Module Armory
 
                 If Not AllItemsArray_Id.Contains(parts(1)) Then CheckItemDB(parts(1), "0")
                 Dim name As String = getItemNameFromId(parts(1))
-                If name <> "" And Not slotCombo(slot).Items.Contains(name) Then slotCombo(slot).Items.Add(name)
-                slotCombo(slot).Text = name
+                Dim combo As ComboBox = slotCombo(slot)
+                If name <> "" And Not combo.Items.Contains(name) Then combo.Items.Add(name)
+                combo.Text = name
 
                 For gem As Integer = 2 To 4
                     If Val(parts(gem)) <> 0 And Not GemHash_Id.Contains(parts(gem)) Then parseGemFromWowhead(CInt(parts(gem)))
