@@ -111,11 +111,12 @@ Public Module Armory
     ''' <summary>
     ''' True when every socket of the item (fields 5 to 7) holds a gem that fits it, by the rules of
     ''' GemSelector.checkSocketColors: red takes 0, 3 and 5, yellow 2, 4 and 5, blue 1, 3 and 4, and
-    ''' meta and prismatic sockets any gem.
+    ''' meta and prismatic sockets any gem or none.
     ''' </summary>
     Private Function socketBonusMet(ByVal item() As String, ByVal gems() As String) As Boolean
         For socket As Integer = 0 To 2
             If item(5 + socket) <> "0" And item(5 + socket) <> "" Then
+                If (item(5 + socket) = "1" Or item(5 + socket) = "14") AndAlso (socket > UBound(gems) OrElse gems(socket) = "0") Then Continue For
                 If socket > UBound(gems) Then Return False
                 Dim gem() As String = Split(CStr(GemHash_Id(gems(socket))), ";")
                 If UBound(gem) < 2 Then Return False

@@ -18,6 +18,7 @@ Module DataFiles
                 CurrentGems.Clear()
                 CurrentEnchants.Clear()
                 GearSetHash.Clear()
+                Form1.SetCombo.Items.Clear()
                 Dim Lines As String() = System.IO.File.ReadAllLines(Form1.LoadChar.FileName)
                 Dim version As String = Lines(0)
                 If appversion <> version Then

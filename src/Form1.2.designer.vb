@@ -892,7 +892,7 @@ Partial Class Form1
         '
         Me.OffhandGemButt.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.OffhandGemButt.Location = New System.Drawing.Point(356, 356)
-        Me.OffhandGemButt.Name = "OffhandGemButt"
+        Me.OffhandGemButt.Name = "OffHandGemButt"
         Me.OffhandGemButt.Size = New System.Drawing.Size(38, 23)
         Me.OffhandGemButt.TabIndex = 42
         Me.OffhandGemButt.Text = "Gem"

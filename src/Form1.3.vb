@@ -154,167 +154,133 @@ Partial Public Class Form1
 #End Region
 #Region "Rating Updates"
     ''' <summary>
-    ''' Fields 5 to 7 of a gear string are its socket fields, and a slot's button shows if any of
-    ''' them is non-empty. A slot string with no ';' leaves its button as it was. Any string that
-    ''' does contain ';' must have at least eight fields, or the indexing throws.
+    ''' Fields 5 to 7 of a gear string are its socket fields, "0" for none, and a slot's button
+    ''' shows if its item has a socket. An empty slot hides it. Any string that does contain ';'
+    ''' must have at least eight fields, or the indexing throws.
     ''' </summary>
     Private Sub updateGemBoxes()
 
         Dim tempStr() As String
 
         tempStr = Split(CurrentGear("Head"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                HeadGemButt.Show()
-            Else
-                HeadGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            HeadGemButt.Show()
+        Else
+            HeadGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Neck"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                NeckGemButt.Show()
-            Else
-                NeckGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            NeckGemButt.Show()
+        Else
+            NeckGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Shoulder"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                ShoulderGemButt.Show()
-            Else
-                ShoulderGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            ShoulderGemButt.Show()
+        Else
+            ShoulderGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Back"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                BackGemButt.Show()
-            Else
-                BackGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            BackGemButt.Show()
+        Else
+            BackGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Chest"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                ChestGemButt.Show()
-            Else
-                ChestGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            ChestGemButt.Show()
+        Else
+            ChestGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Wrist"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                WristGemButt.Show()
-            Else
-                WristGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            WristGemButt.Show()
+        Else
+            WristGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("MainHand"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                MainHandGemButt.Show()
-            Else
-                MainHandGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            MainHandGemButt.Show()
+        Else
+            MainHandGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("OffHand"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                OffhandGemButt.Show()
-            Else
-                OffhandGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            OffhandGemButt.Show()
+        Else
+            OffhandGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Relic"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                RelicGemButt.Show()
-            Else
-                RelicGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            RelicGemButt.Show()
+        Else
+            RelicGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Hands"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                HandsGemButt.Show()
-            Else
-                HandsGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            HandsGemButt.Show()
+        Else
+            HandsGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Waist"), ";")
-        If UBound(tempStr) > 0 Then
-            ' The waist button also shows when this enchant code is present, even if all socket
-            ' fields are empty.
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Or CurrentEnchants("Waist") = "1230012" Then
-                WaistGemButt.Show()
-            Else
-                WaistGemButt.Hide()
-            End If
+        ' The waist button also shows when this enchant code is present, even if all socket
+        ' fields are empty.
+        If UBound(tempStr) > 0 AndAlso (((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Or CurrentEnchants("Waist") = "1230012") Then
+            WaistGemButt.Show()
+        Else
+            WaistGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Legs"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                LegsGemButt.Show()
-            Else
-                LegsGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            LegsGemButt.Show()
+        Else
+            LegsGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Feet"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                FeetGemButt.Show()
-            Else
-                FeetGemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            FeetGemButt.Show()
+        Else
+            FeetGemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Finger1"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                Finger1GemButt.Show()
-            Else
-                Finger1GemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            Finger1GemButt.Show()
+        Else
+            Finger1GemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Finger2"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                Finger2GemButt.Show()
-            Else
-                Finger2GemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            Finger2GemButt.Show()
+        Else
+            Finger2GemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Trinket1"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                Trinket1GemButt.Show()
-            Else
-                Trinket1GemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            Trinket1GemButt.Show()
+        Else
+            Trinket1GemButt.Hide()
         End If
 
         tempStr = Split(CurrentGear("Trinket2"), ";")
-        If UBound(tempStr) > 0 Then
-            If Not tempStr(5) = "" Or Not tempStr(6) = "" Or Not tempStr(7) = "" Then
-                Trinket2GemButt.Show()
-            Else
-                Trinket2GemButt.Hide()
-            End If
+        If UBound(tempStr) > 0 AndAlso ((tempStr(5) <> "0" Or tempStr(6) <> "0" Or tempStr(7) <> "0") And (tempStr(5) <> "" Or tempStr(6) <> "" Or tempStr(7) <> "")) Then
+            Trinket2GemButt.Show()
+        Else
+            Trinket2GemButt.Hide()
         End If
 
     End Sub
@@ -522,24 +488,28 @@ Partial Public Class Form1
         Application.Exit()
     End Sub
     Private Sub GearToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GearToolStripMenuItem1.Click
-        Dim ItemImporter = New ItemImporter_Gear
-        ItemImporter.ShowDialog(Me)
+        Using ItemImporter = New ItemImporter_Gear
+            ItemImporter.ShowDialog(Me)
+        End Using
     End Sub
     Private Sub GemToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GemToolStripMenuItem1.Click
-        Dim GemImporter = New ItemImporter_Gem
-        GemImporter.ShowDialog(Me)
+        Using GemImporter = New ItemImporter_Gem
+            GemImporter.ShowDialog(Me)
+        End Using
     End Sub
     Private Sub EnchantToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim ItemImporter = New ItemImporter_Gear
         ItemImporter.ShowDialog(Me)
     End Sub
     Private Sub GearToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GearToolStripMenuItem2.Click
-        Dim ItemEditor = New ItemEditor_Gear
-        ItemEditor.ShowDialog(Me)
+        Using ItemEditor = New ItemEditor_Gear
+            ItemEditor.ShowDialog(Me)
+        End Using
     End Sub
     Private Sub GemsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GemsToolStripMenuItem.Click
-        Dim GemEditor = New ItemEditor_Gems
-        GemEditor.ShowDialog(Me)
+        Using GemEditor = New ItemEditor_Gems
+            GemEditor.ShowDialog(Me)
+        End Using
     End Sub
 #End Region
 

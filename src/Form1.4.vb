@@ -2,13 +2,15 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub EnchantsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnchantsToolStripMenuItem.Click
-        Dim form2 As New ItemEditor_Enchants
-        form2.ShowDialog(Me)
+        Using form2 As New ItemEditor_Enchants
+            form2.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub SocketBonusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SocketBonusToolStripMenuItem.Click
-        Dim form2 As New ItemEditor_Sockets
-        form2.ShowDialog(Me)
+        Using form2 As New ItemEditor_Sockets
+            form2.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub ComparisonToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComparisonToolStripMenuItem.Click
@@ -28,14 +30,16 @@ Partial Public Class Form1
             StoredDefMetaGem = SplitString(0)
             SplitString = Split(GemHash_Name.Item(DefPrisGem.Text), ";")
             StoredDefPrisGem = SplitString(0)
-            Dim form2 As New ItemComparison
-            form2.ShowDialog(Me)
+            Using form2 As New ItemComparison
+                form2.ShowDialog(Me)
+            End Using
         End If
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        Dim ab As New AboutBox1
-        ab.ShowDialog(Me)
+        Using ab As New AboutBox1
+            ab.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub GemButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
@@ -48,9 +52,10 @@ Partial Public Class Form1
         ' The button's name tells the selector which slot it is for. sender is Object, so this
         ' late-bound call needs Option Strict Off.
         Dim GemWin As String = sender.name.ToString
-        Dim gemselect As New GemSelector
-        gemselect.gemwindow = GemWin
-        gemselect.ShowDialog(Me)
+        Using gemselect As New GemSelector
+            gemselect.gemwindow = GemWin
+            gemselect.ShowDialog(Me)
+        End Using
         updateRatings()
     End Sub
 
@@ -63,9 +68,10 @@ Partial Public Class Form1
         ' "HeadEnchButt" gives "Head", which must match a CurrentGear key.
         Dim enchSlot As String = Replace(EnchWin, "EnchButt", "")
         If CurrentGear.Item(enchSlot) <> "" Then
-            Dim enchantselect As New EnchantSelector
-            enchantselect.enchantWindow = EnchWin
-            enchantselect.ShowDialog(Me)
+            Using enchantselect As New EnchantSelector
+                enchantselect.enchantWindow = EnchWin
+                enchantselect.ShowDialog(Me)
+            End Using
             ' With this waist enchant, the belt gem button shows whatever sockets the belt has.
             If CurrentEnchants.Item("Waist") = "1230012" Then
                 WaistGemButt.Show()

@@ -20,7 +20,7 @@ Public Module Other
         If Form1.Talent_CallofFlame.Text <> "0" Then
             TalentsHash("CallFla") = Form1.Talent_CallofFlame.Text * 0.05
         Else
-            TalentsHash("CallFla") = 1D
+            TalentsHash("CallFla") = 0D
         End If
 
         If Form1.Talent_LavaSurge.Text <> "0" Then

@@ -147,7 +147,7 @@ Module Spells
             checkClearcasting(CLtemp, CCStatetemp)
             clearcastingstate = CCStatetemp
             CLEARCAST = CLtemp
-            rawDamage.Add("1,0,0," & clearcastingstate & "," & currentTime)
+            rawDamage.Add(overload & ",0,0," & clearcastingstate & "," & currentTime)
         End If
     End Sub
     Sub doFlameShock(ByVal misspct, ByVal currentTime, ByRef CLEARCAST, ByRef clearcastingstate, ByRef clearcastingstart, ByRef FlameShockActive, ByVal eleoathbonus, ByVal splo, ByVal sphi)

@@ -38,6 +38,8 @@ Public Class CharacterFileTests
 
                    Ui.Answer = Sub(d) Ui.PickFile(main.LoadChar, file)
                    main.LoadSavedDataToolStripMenuItem.PerformClick()
+                   ' A second load lists only its own sets.
+                   main.LoadSavedDataToolStripMenuItem.PerformClick()
                    Assert.Equal("Dwarf", main.RaceSelect.Text)
                    Assert.Equal("Two Words", main.RealmSelect.Text)
                    Assert.Equal("3", main.Talent_LavaFlows.Text)
@@ -46,7 +48,7 @@ Public Class CharacterFileTests
                    Assert.Equal("Band of Storms", main.Finger2Combo.Text)
                    Assert.Equal("41285;91002;0", CurrentGems("Head"))
                    Assert.Equal(EnchantHash_Id("92001"), CurrentEnchants("Head"))
-                   Assert.Contains("Raid", main.SetCombo.Items.Cast(Of String))
+                   Assert.Equal({"Raid"}, main.SetCombo.Items.Cast(Of String))
                    Assert.Equal(sheet, main.SpellPower.Text & " " & main.HitRating.Text & " " & main.CritPercent.Text)
                    Assert.DoesNotContain("Save file is outdated.", Ui.Shown(Ui.Shown.Count - 1))
                End Sub)

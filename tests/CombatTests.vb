@@ -29,6 +29,11 @@ Public Class CombatTests
                    ' With no latency every cast still lands: about one a 1.5 to 2 seconds of five minutes.
                    Dim casts As Integer = CInt(main.TextBox1.Lines.First(Function(l) l.StartsWith("Total Spells: ")).Substring(14))
                    Assert.InRange(casts, 150, 200)
+
+                   ' A Lava Burst overload (4) that misses is logged as one, not as a Lava Burst (1).
+                   Dim cc As Integer, ccState As Integer, ccStart As Integer, unleash As Integer
+                   Spells.doLavaBurst(101, 4, 1, cc, ccState, ccStart, 0, 0, unleash, 1000, 1100)
+                   Assert.StartsWith("4,0,0,", CStr(rawDamage(rawDamage.Count - 1)))
                End Sub)
     End Sub
 
@@ -45,6 +50,10 @@ Public Class CombatTests
                    main.AddSpellDmg.Text = "500"
                    Fire(main)
                    Assert.Equal(CInt(main.DPSforCycle.Text) - first, CInt(main.DiffDPSText.Text))
+                   Assert.True(CInt(main.DiffDPSText.Text) > 0)
+                   ' Rank 1 of Call of Flame adds to Lava Burst what rank 0 does not.
+                   main.Talent_CallofFlame.Text = "1"
+                   Fire(main)
                    Assert.True(CInt(main.DiffDPSText.Text) > 0)
                End Sub)
     End Sub

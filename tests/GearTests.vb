@@ -47,6 +47,9 @@ Public Class GearTests
                    Assert.Equal(325 + 54 + 40 + 60, IntFromGear)
                    Assert.Equal("0", main.HitRating.Text)
                    Assert.Equal("231", main.MasteryRating.Text)
+                   ' An empty meta socket does not fail the bonus.
+                   ChooseGems(main.HeadGemButt, True, "None", "Rigid Tide Stone")
+                   Assert.Equal(325 + 60 + 20, IntFromGear)
 
                    main.HeadCombo.Text = "None"
                    Assert.Equal("", CurrentGear("Head"))
@@ -79,6 +82,11 @@ Public Class GearTests
                    ChooseGems(main.ChestGemButt, True, "Brilliant Cinder Stone", "Purified Dusk Stone")
                    Assert.Equal("91001;91004;0", CurrentGems("Chest"))
                    Assert.Equal(321 + 40 + 20 + 20, IntFromGear)
+
+                   main.OffHandCombo.Text = "Tome of Burning Skies"
+                   ChooseGems(main.OffhandGemButt, True, "Reckless Ember Stone")
+                   Assert.Equal("91006;0;0", CurrentGems("OffHand"))
+                   Assert.Equal(321 + 40 + 20 + 20 + 168 + 20, IntFromGear)
                End Sub)
     End Sub
 
@@ -152,6 +160,7 @@ Public Class GearTests
                    main.HeadCombo.Text = "Helm of the Stormcaller"
                    ChooseGems(main.HeadGemButt, True, "Burning Storm Diamond", "Rigid Tide Stone")
                    ChooseEnchant(main.HeadEnchButt, "Arcanum of the Storm")
+                   main.ChestCombo.Text = "Robes of the Cinder Tide"
                    main.SetSaveButton.PerformClick()
                    Assert.Empty(GearSetHash)
                    main.SetCombo.Text = "Raid"
@@ -159,8 +168,11 @@ Public Class GearTests
                    Dim sheet As String = main.SpellPower.Text
 
                    main.HeadCombo.Text = "Cowl of Rising Tides"
+                   main.LegsCombo.Text = "Leggings of the Stormcaller"
                    Assert.NotEqual(sheet, main.SpellPower.Text)
                    main.SetLoadButton.PerformClick()
+                   Assert.False(main.ChestGemButt.Visible)
+                   Assert.False(main.LegsGemButt.Visible)
                    Assert.Equal("Helm of the Stormcaller", main.HeadCombo.Text)
                    Assert.Equal("91007;91002;0", CurrentGems("Head"))
                    Assert.Equal(EnchantHash_Id("92001"), CurrentEnchants("Head"))
