@@ -179,11 +179,17 @@ Public Module Armory
     ''' <summary>
     ''' Stores a record under its id, the field before its name, and its name, in place of the older
     ''' record of that id, rewrites the data file from the name table as the editors do, and returns it.
+    ''' A name that another id holds is stored as name (id), as the data files are loaded.
     ''' </summary>
     Private Function storeRecord(ByVal record As String, ByVal ids As Hashtable, ByVal names As Hashtable, _
                                  ByVal nameField As Integer, ByVal path As String) As String
         Dim fields() As String = Split(record, ";")
-        If ids.Contains(fields(nameField - 1)) Then names.Remove(Split(ids(fields(nameField - 1)), ";")(nameField))
+        If ids.Contains(fields(nameField - 1)) Then
+            Dim oldName As String = Split(ids(fields(nameField - 1)), ";")(nameField)
+            If names(oldName) <> ids(fields(nameField - 1)) Then oldName &= " (" & fields(nameField - 1) & ")"
+            names.Remove(oldName)
+        End If
+        If names.Contains(fields(nameField)) Then fields(nameField) &= " (" & fields(nameField - 1) & ")"
         ids(fields(nameField - 1)) = record
         names(fields(nameField)) = record
         writeData(path, names)

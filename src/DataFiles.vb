@@ -282,11 +282,11 @@ Module DataFiles
                         ' Lines after the current set are further gear sets, each stored whole
                         ' under its first comma field. An empty line, such as the trailing one the
                         ' saver leaves, is skipped. A repeated set name replaces the earlier entry
-                        ' in GearSetHash.
+                        ' in GearSetHash. Like the current set, each is keyed without spaces.
                         For I As Integer = 6 To Lines.Count - 1
                             Dim setstuff() As String = Split(Lines(I), ",")
                             If Lines(I) <> "" Then
-                                Lines(I).Replace(" ", "")
+                                setstuff = Split(Lines(I).Replace(" ", ""), ",")
                                 GearSetHash(setstuff(0)) = Lines(I)
                                 Form1.SetCombo.Items.Add(setstuff(0))
                             End If
@@ -385,11 +385,11 @@ Module DataFiles
 
         Dim tempstring As String = ""
         ' An empty set name is saved as Default, so the gear line always starts with a name the
-        ' loader can key on.
+        ' loader can key on. "." and "," separate the fields, so the name is saved without them.
         If Form1.SetCombo.Text = "" Then
             tempstring &= "Default"
         Else
-            tempstring &= Form1.SetCombo.Text
+            tempstring &= Form1.SetCombo.Text.Replace(".", "").Replace(",", "")
         End If
 
         buffer &= tempstring & ","
@@ -509,7 +509,7 @@ Module DataFiles
     ''' <summary>
     ''' Each line is slot code;id;name and so on, and lines without a semicolon are skipped. A line
     ''' with exactly two fields fails on the name index. The catch then ends the whole load at that
-    ''' line and the sort at the end is skipped.
+    ''' line and the sort at the end is skipped. A repeated name is listed as name (id), as gems are.
     ''' </summary>
     Sub loadGearData()
         Try
@@ -518,6 +518,7 @@ Module DataFiles
                 For Each line As String In data_lines
                     Dim temp() = Split(line, ";")
                     If UBound(temp) > 0 Then
+                        If AllItemsArray_Name.Contains(temp(2)) Then temp(2) &= " (" & temp(1) & ")"
                         ' Several codes share one list: 5 and 20 go to chest, 13, 17 and 21 to
                         ' main hand, and 14 and 23 to off hand. Finger and trinket items fill both
                         ' combo boxes of their pair.

@@ -48,8 +48,9 @@ Partial Public Class Form1
 
 #Region "Import from Armory"
     Private Sub ImportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportButton.Click
-        ' Character and realm must be non-empty. Zone is passed as it stands.
-        If CharSelect.Text <> "" And RealmSelect.Text <> "" Then
+        ' Character and realm must be non-empty. Zone is passed as it stands. A click while an
+        ' import runs does nothing.
+        If CharSelect.Text <> "" And RealmSelect.Text <> "" And Not ArmoryWorker.IsBusy Then
             ' Copied into fields before the worker starts because ArmoryWorker_DoWork reads these
             ' fields, not the controls.
             charName = CharSelect.Text

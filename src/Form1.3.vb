@@ -310,10 +310,10 @@ Partial Public Class Form1
             AddHasteInput = Math.Round(CDec(AddHasteRate.Text))
         End If
         If AddCritPerc.Text <> "" Then
-            ' 5 and Talent_Acuity are added only when AddCritPerc has text. With the box empty,
-            ' neither reaches the crit total.
-            AddCritInput = CDec(AddCritPerc.Text) + 5 + CInt(Talent_Acuity.Text)
+            AddCritInput = CDec(AddCritPerc.Text)
         End If
+        ' 5 and Talent_Acuity are added whether or not AddCritPerc has text.
+        AddCritInput += 5 + CInt(Talent_Acuity.Text)
         If AddCritRate.Text <> "" Then
             AddCritRateInput = Math.Round(CDec(AddCritRate.Text))
         End If

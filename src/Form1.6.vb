@@ -2,6 +2,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Sub SetSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetSaveButton.Click
+        ' "." and "," separate the saved fields, so the set name is saved without them.
+        SetCombo.Text = SetCombo.Text.Replace(".", "").Replace(",", "")
         If SetCombo.Text <> "" Then
             Dim TempString = ""
             ' A saved set is one string: the set name, then 17 item IDs, each followed by a comma
@@ -26,7 +28,7 @@ Partial Public Class Form1
             TempString = TempString & getItemIDFromName(Trinket1Combo.Text) & ","
             ' The last item ends with "." instead of "," so that loading can split the string into
             ' items, gems and enchants. No saved field may contain "." or "," or the indices used
-            ' on load shift.
+            ' on load shift; the set name had them taken out above.
             TempString = TempString & getItemIDFromName(Trinket2Combo.Text) & "."
             ' The gem and enchant keys are spelled "Shoulder", not "Shoulders". They must match
             ' the keys that load adds back, and the order here must match the indices used there.
@@ -78,7 +80,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SetLoadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetLoadButton.Click
-        If SetCombo.Text <> "" Then
+        ' A name with no saved set, such as one just deleted, loads nothing.
+        If SetCombo.Text <> "" And GearSetHash.Contains(SetCombo.Text) Then
             ' loadDisable stays True while the combos and dictionaries are refilled. It is cleared
             ' only once every slot has its item, gem and enchant.
             loadDisable = True

@@ -24,11 +24,11 @@ Public Class GemSelector
         Dim gem2id As String = ""
 
         ' Combo text is the gem name plus an optional " (stats)" suffix, so splitting on " ("
-        ' recovers the name for the GemHash_Name lookup. An empty or "None" socket is stored as id
-        ' "0".
+        ' recovers the name for the GemHash_Name lookup. An empty or "None" socket, or a name that
+        ' is not a stored gem, is stored as id "0".
         If (Gem0Combo.Text <> "" And Gem0Combo.Text <> "None") Then
             Dim arr = Split(Gem0Combo.Text, " (")
-            Dim colorarr = Split(GemHash_Name(arr(0)), ";")
+            Dim colorarr = Split(If(GemHash_Name(arr(0)), "0"), ";")
             gem0id = colorarr(0)
         Else
             gem0id = "0"
@@ -36,7 +36,7 @@ Public Class GemSelector
 
         If (Gem1Combo.Text <> "" And Gem1Combo.Text <> "None") Then
             Dim arr = Split(Gem1Combo.Text, " (")
-            Dim colorarr = Split(GemHash_Name(arr(0)), ";")
+            Dim colorarr = Split(If(GemHash_Name(arr(0)), "0"), ";")
             gem1id = colorarr(0)
         Else
             gem1id = "0"
@@ -44,7 +44,7 @@ Public Class GemSelector
 
         If (Gem2Combo.Text <> "" And Gem2Combo.Text <> "None") Then
             Dim arr = Split(Gem2Combo.Text, " (")
-            Dim colorarr = Split(GemHash_Name(arr(0)), ";")
+            Dim colorarr = Split(If(GemHash_Name(arr(0)), "0"), ";")
             gem2id = colorarr(0)
         Else
             gem2id = "0"

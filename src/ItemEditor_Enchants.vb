@@ -61,9 +61,13 @@ Public Class ItemEditor_Enchants
             '   reorder the hashes
             EnchantHash_Name.Remove(id(0))
             ' The old name is removed before the new one is added so that saving with an unchanged
-            ' name still works. If Add raises, the old entry is already gone from memory and the
-            ' catch only reports it.
-            EnchantHash_Name.Add(NameTextBox.Text, gemData)
+            ' name still works. A name that another enchant holds is stored as name (id), as the
+            ' loader does.
+            If EnchantHash_Name.Contains(NameTextBox.Text) Then
+                EnchantHash_Name.Add(NameTextBox.Text & " (" & IDTextBox.Text & ")", gemData)
+            Else
+                EnchantHash_Name.Add(NameTextBox.Text, gemData)
+            End If
             ' The ID box is read-only, so this key stays fixed. Assigning through Item replaces
             ' the existing record instead of adding a second one.
             EnchantHash_Id.Item(IDTextBox.Text) = gemData
@@ -92,6 +96,7 @@ Public Class ItemEditor_Enchants
     End Sub
 
     Private Sub EnchEditDeleteButton_Click(sender As Object, e As EventArgs) Handles EnchEditDeleteButton.Click
+        If EnchantComboBox.Text = "" Then Exit Sub
         '   attempt to remove the selected enchant from the enchant data
         Try
             '   remove the item from the hash

@@ -101,12 +101,11 @@ Public Class ItemEditor_Gear
 
             ' False truncates the file. It is rebuilt from every entry in AllItemsArray_Name, in
             ' that table's enumeration order.
-            Dim myWriter As New System.IO.StreamWriter("Data/gear.data", False)
-
-            For Each Item In AllItemsArray_Name
-                myWriter.WriteLine(Item.value)
-            Next
-            myWriter.Close()
+            Using myWriter As New System.IO.StreamWriter("Data/gear.data", False)
+                For Each Item In AllItemsArray_Name
+                    myWriter.WriteLine(Item.value)
+                Next
+            End Using
 
             processComboBox()
             itemChanged = True
@@ -124,12 +123,11 @@ Public Class ItemEditor_Gear
                 AllItemsArray_Name.Remove(ItemComboBox.Text)
                 AllItemsArray_Id.Remove(IDTextBox.Text)
 
-                Dim myWriter As New System.IO.StreamWriter("Data/gear.data", False)
-
-                For Each Item In AllItemsArray_Name
-                    myWriter.WriteLine(Item.value)
-                Next
-                myWriter.Close()
+                Using myWriter As New System.IO.StreamWriter("Data/gear.data", False)
+                    For Each Item In AllItemsArray_Name
+                        myWriter.WriteLine(Item.value)
+                    Next
+                End Using
 
                 processComboBox()
                 itemChanged = True

@@ -97,8 +97,8 @@ Public Class ItemEditor_Sockets
             'rewrite the file
             writer = New StreamWriter("Data/socketbonus.data", False)
 
-            ' The file is rebuilt from the remaining name entries.
-            For Each objIsEnchant In SocketBonus_Name
+            ' The file is rebuilt from the remaining id entries, as Save does.
+            For Each objIsEnchant In SocketBonus_Id
                 writer.WriteLine(objIsEnchant.Value)
             Next
             writer.Close()
@@ -209,7 +209,9 @@ Public Class ItemEditor_Sockets
         Dim itemId As String = ""
         Dim array() As String
 
-        ' The item id is field 1 of the record found by the item name.
+        ' The item id is field 1 of the record found by the item name. An item that is not listed,
+        ' shown as "Unknown", keeps the id that the bonus holds.
+        If Not AllItemsArray_Name.Contains(name) Then Return Split(SocketBonus_Id(IDTextBox.Text), ";")(1)
         array = Split(AllItemsArray_Name(name), ";")
         itemId = array(1)
         Return itemId

@@ -28,6 +28,8 @@ Public Class ItemImporter_Gear
                     ' A record without ";" has a single field and is ignored, as is any slot code
                     ' not listed below; neither stores anything.
                     If UBound(GDRA) > 0 Then
+                        ' A name that another item holds is listed as name (id).
+                        If AllItemsArray_Name(GDRA(2)) <> Result Then GDRA(2) &= " (" & GDRA(1) & ")"
                         If GDRA(0) = "1" Then
 
                             ' Removing an existing key first lets a re-imported item replace its

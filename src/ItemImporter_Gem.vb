@@ -15,12 +15,13 @@ Public Class ItemImporter_Gem
             Dim GDRA As String()
 
             For Each Item In AllItems
-                If Not Item = "" Then
+                If IsNumeric(Item) Then
                     Result = ""
                     Result = CStr(Armory.parseGemFromWowhead(CInt(Item)))
                     ' The record's fields are 0 id, 1 name, 2 colour code; the whole record is
-                    ' stored under both keys.
+                    ' stored under both keys, the name as name (id) where another gem holds it.
                     GDRA = Split(Result, ";")
+                    If GemHash_Name(GDRA(1)) <> Result Then GDRA(1) &= " (" & GDRA(0) & ")"
                     ' Both tables drop the old entry first, so re-importing an id replaces it.
                     If GemHash_Id.Contains(Item) Then
                         GemHash_Id.Remove(Item)

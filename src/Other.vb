@@ -284,6 +284,7 @@ Public Module Other
                 FSTickTime = ESCast1
                 rawDamage.Add("12")
                 HeroismNotDone = TimePassed
+                HeroismStart = TimePassed
             End If
             ' Clearcasting lasts 15 seconds from clearcastingstart; event 7 logs its end.
             If clearcastingstate = 1 And clearcastingstart + 15 <= TimePassed Then
@@ -670,6 +671,7 @@ Public Module Other
             If StoredHeroism And heroismCheck = 0 Then 'Reduce Spell Cast Time if Heroism is used
                 heroismCheck = 1
                 HeroismNotDone = spellTimePassed
+                HeroismStart = spellTimePassed
                 LBcastTime = LBcast1
                 GCDcastTime = FScast1
                 LvBcastTime = LvBcast1
@@ -706,10 +708,11 @@ Public Module Other
                     spellCasts(2) += 1
                     FSring = 1
                     nextActionTime = GCDcastTime + StoredInstantLatency + spellTimePassed
-                ElseIf ESCheck = 1 And ShockLastCast <= spellTimePassed And ESLastCast + StoredRollingRamp <= spellTimePassed And (FSCheck = 0 Or FSring = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= spellTimePassed) Then
-                    ' Earth Shock waits StoredRollingRamp seconds after the previous one. Each
-                    ' Earth Shock also credits one Fulmination hit; Fulmination has no cast count
-                    ' of its own, and the report uses the Earth Shock count for it.
+                ElseIf ESCheck = 1 And ShockLastCast + 6 <= spellTimePassed And ESLastCast + StoredRollingRamp <= spellTimePassed And (FSCheck = 0 Or FSring = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= spellTimePassed) Then
+                    ' Earth Shock waits StoredRollingRamp seconds after the previous one, and 6
+                    ' seconds after any shock. Each Earth Shock also credits one Fulmination hit;
+                    ' Fulmination has no cast count of its own, and the report uses the Earth
+                    ' Shock count for it.
                     spellDamage(7) += ESval
                     spellDamage(8) += FULval
                     ESLastCast = spellTimePassed
@@ -773,7 +776,7 @@ Public Module Other
         'end cycle
         '********************************************************************
 
-        timeWasted = (spellCasts(0) + spellCasts(1) + spellCasts(3)) * StoredLatency + (spellCasts(2) + spellCasts(6)) * StoredInstantLatency
+        timeWasted = (spellCasts(0) + spellCasts(1) + spellCasts(3)) * StoredLatency + (spellCasts(2) + spellCasts(6) + spellCasts(7)) * StoredInstantLatency
         EOChance = StoredEleOverChance / 100
         ' Overload is estimated, not rolled: 75 percent of Lightning Bolt, Chain Lightning and
         ' Lava Burst damage, times the chance. For 1,000,000 such damage at 27.16 percent this
@@ -1071,7 +1074,7 @@ Public Module Other
                     totalSpells = totalSpells + 1
                     CLdamage = CLdamage + CInt(eventParts(1))
                     Dim castTime As Decimal = CDec(eventParts(4))
-                    Dim timeStamp As String = castTime.ToString("[####0.00] ", System.Globalization.CultureInfo.InvariantCulture)
+                    Dim timeStamp As String = castTime.ToString("[####0.000] ", System.Globalization.CultureInfo.InvariantCulture)
                     If eventParts(3) = "1" Then
                         clearcastSpells = clearcastSpells + 1
                     End If

@@ -132,7 +132,7 @@ Module Spells
                 CLEARCAST = 2
                 clearcastingstate = 1
                 clearcastingstart = currentTime
-            Else
+            ElseIf overload <> 4 Then
                 Dim CLtemp, CCStatetemp As Integer
                 CLtemp = CLEARCAST
                 CCStatetemp = clearcastingstate
@@ -141,12 +141,15 @@ Module Spells
                 CLEARCAST = CLtemp
             End If
         Else
-            Dim CLtemp, CCStatetemp As Integer
-            CLtemp = CLEARCAST
-            CCStatetemp = clearcastingstate
-            checkClearcasting(CLtemp, CCStatetemp)
-            clearcastingstate = CCStatetemp
-            CLEARCAST = CLtemp
+            ' As with the other spells, an overload copy that misses skips the clearcasting check.
+            If overload <> 4 Then
+                Dim CLtemp, CCStatetemp As Integer
+                CLtemp = CLEARCAST
+                CCStatetemp = clearcastingstate
+                checkClearcasting(CLtemp, CCStatetemp)
+                clearcastingstate = CCStatetemp
+                CLEARCAST = CLtemp
+            End If
             rawDamage.Add(overload & ",0,0," & clearcastingstate & "," & currentTime)
         End If
     End Sub
@@ -234,7 +237,7 @@ Module Spells
                 spelldmg = spelldmg * 0.75
             End If
             rawDamage.Add(overload & "," & spelldmg.ToString & "," & critdec.ToString & "," & clearcastingstate & "," & currentTime)
-            If critdec = 2 Then
+            If critdec = 2 And overload <> 4 Then
                 If clearcastingstate = 0 Then
                     rawDamage.Add("6")
                 Else
@@ -512,9 +515,8 @@ Module Spells
         End If
         If Spell = "Ful" Then
             spelldmg = spelldmg * 1.15
-            ' The model uses the stored target charge count as the full multiplier. doFulmination
-            ' uses charges minus 3.
-            spelldmg = spelldmg * StoredFulmCharge
+            ' The charges above three count, as in doFulmination.
+            spelldmg = spelldmg * (StoredFulmCharge - 3)
         End If
         critmult = 0.5
         If StoredMetaCrit = 1 Then

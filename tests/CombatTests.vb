@@ -34,6 +34,22 @@ Public Class CombatTests
                    Dim cc As Integer, ccState As Integer, ccStart As Integer, unleash As Integer
                    Spells.doLavaBurst(101, 4, 1, cc, ccState, ccStart, 0, 0, unleash, 1000, 1100)
                    Assert.StartsWith("4,0,0,", CStr(rawDamage(rawDamage.Count - 1)))
+                   ' Overload copies, missed, hit or crit, leave clearcasting as it was.
+                   cc = 2
+                   ccState = 1
+                   Spells.doLavaBurst(101, 4, 1, cc, ccState, ccStart, 0, 0, unleash, 1000, 1100)
+                   Spells.doLavaBurst(0, 4, 1, cc, ccState, ccStart, 1, 1, unleash, 1000, 1100)
+                   StoredCritPerc = 200
+                   Spells.doChainLightning(0, 4, 1, cc, ccState, ccStart, 1, 1000, 1100, 0)
+                   Assert.Equal({2, 1, 0}, {cc, ccState, ccStart})
+
+                   ' Heroism lasts 40 seconds and comes back after ten minutes.
+                   main.Heroism.Checked = True
+                   main.FightLength.Text = "11"
+                   main.ClearButton.PerformClick()
+                   Fire(main)
+                   Assert.Equal(2, main.TextBox1.Lines.Count(Function(l) l.Contains("Heroism!")))
+                   Assert.Equal(2, main.TextBox1.Lines.Count(Function(l) l.Contains("Heroism Faded")))
                End Sub)
     End Sub
 
@@ -69,6 +85,35 @@ Public Class CombatTests
                    ' that the last one lands.
                    Assert.Contains("Lightning Bolt damage done: ", main.TextBox1.Text)
                    Assert.Contains(" - 149 bolts fired", main.TextBox1.Text)
+
+                   ' Heroism comes back after ten minutes for 40 seconds only, so a twelfth minute
+                   ' adds thirty unhasted bolts.
+                   main.Heroism.Checked = True
+                   main.FightLength.Text = "11"
+                   Dim bolts As Integer = CInt(Split(Split(Result(main, "Lightning Bolt"), " - ")(1), " ")(0))
+                   main.FightLength.Text = "12"
+                   Assert.Contains(" - " & bolts + 30 & " bolts fired", Result(main, "Lightning Bolt"))
+               End Sub)
+    End Sub
+
+    ''' <summary>Fires and returns this spell's line of the model's results.</summary>
+    Private Shared Function Result(ByVal main As Form1, ByVal spell As String) As String
+        main.ClearButton.PerformClick()
+        Fire(main)
+        Return main.TextBox1.Lines.First(Function(l) l.StartsWith(spell & " damage done: "))
+    End Function
+
+    <Fact>
+    Public Sub ModelFulminationCountsTheChargesAboveThree()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ready(True)
+                   main.Spells_ES.Checked = True
+                   Dim average As New List(Of Decimal)
+                   For Each charges As Integer In {4, 7}
+                       main.FulmCharge.Text = CStr(charges)
+                       average.Add(CDec(Split(Split(Result(main, "Fulmination"), " casts (")(1), " ")(0)))
+                   Next
+                   Assert.InRange(average(1), average(0) * 4 - 4, average(0) * 4 + 4)
                End Sub)
     End Sub
 

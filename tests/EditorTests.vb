@@ -72,15 +72,23 @@ Public Class EditorTests
                                    slot = editor.SlotTextBox.Text
                                    editor.IntTextBox.Text = "65"
                                    editor.EnchEditSaveButton.PerformClick()
+                                   ' With no enchant chosen, Delete does nothing.
+                                   editor.EnchEditDeleteButton.PerformClick()
+                                   ' A name that another enchant holds keeps both.
+                                   editor.EnchantComboBox.Text = "Inscription of the Sky ; (Shoulders)"
+                                   editor.NameTextBox.Text = "Gloves - Haste"
+                                   editor.EnchEditSaveButton.PerformClick()
                                    editor.EnchantComboBox.Text = "Boots - Mastery ; (Feet)"
                                    editor.EnchEditDeleteButton.PerformClick()
                                    editor.EnchEditCloseButton.PerformClick()
                                End Sub
                    main.EnchantsToolStripMenuItem.PerformClick()
                    Assert.Equal("Head", slot)
-                   Assert.Equal({"Enchant Editor", "Enchant saved", "Enchant deleted"}, Ui.Shown)
+                   Assert.Equal({"Enchant Editor", "Enchant saved", "Enchant saved", "Enchant deleted"}, Ui.Shown)
                    Dim lines() As String = File.ReadAllLines("Data/enchants.data")
                    Assert.Contains("92001;Arcanum of the Storm;1;0;0;0;0;65;35;0;0", lines)
+                   Assert.Contains("92002;Gloves - Haste;3;0;0;0;0;50;0;0;25", lines)
+                   Assert.Contains("92006;Gloves - Haste;10;0;0;0;50;0;0;0;0", lines)
                    Assert.DoesNotContain(lines, Function(l) l.StartsWith("92008;"))
                    Assert.Equal(9, lines.Length)
                    Assert.Equal("92001;Arcanum of the Storm;1;0;0;0;0;65;35;0;0", EnchantHash_Id("92001"))
@@ -92,10 +100,20 @@ Public Class EditorTests
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.Start()
                    Dim shown As String = ""
+                   ' A bonus first seen on an item that is not listed.
+                   SocketBonus_Id("3607") = "3607;99999;+10 Spirit;0;0;0;0;0;0;0;10;0"
+                   SocketBonus_Name("+10 Spirit") = SocketBonus_Id("3607")
                    Ui.Answer = Sub(d)
                                    Dim editor As ItemEditor_Sockets = d
                                    editor.SocketCombo.Text = "+10 Crit"
                                    shown = editor.TypeCombo.Text & " " & editor.AmountCombo.Text & " " & editor.FirstSeenTextBox.Text
+                                   editor.AmountCombo.Text = "12"
+                                   editor.SocketSave.PerformClick()
+                                   ' A name that another bonus holds, then the unlisted item.
+                                   editor.SocketCombo.Text = "+10 Mastery"
+                                   editor.TypeCombo.Text = "Int"
+                                   editor.SocketSave.PerformClick()
+                                   editor.SocketCombo.Text = "+10 Spirit"
                                    editor.AmountCombo.Text = "12"
                                    editor.SocketSave.PerformClick()
                                    editor.SocketCombo.Text = "+10 Haste"
@@ -106,8 +124,10 @@ Public Class EditorTests
                    Assert.Equal("Crit 10 Mantle of the Stormcaller", shown)
                    Dim lines() As String = File.ReadAllLines("Data/socketbonus.data")
                    Assert.Contains("3603;90021;+12 Crit;0;12;0;0;0;0;0;0;0", lines)
+                   Assert.Contains("3605;90081;+10 Int;0;0;0;0;10;0;0;0;0", lines)
+                   Assert.Contains("3607;99999;+12 Spirit;0;0;0;0;0;0;0;12;0", lines)
                    Assert.DoesNotContain(lines, Function(l) l.StartsWith("3604;"))
-                   Assert.Equal(5, lines.Length)
+                   Assert.Equal(6, lines.Length)
                    Assert.True(SocketBonus_Name.Contains("+12 Crit"))
                End Sub)
     End Sub

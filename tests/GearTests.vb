@@ -87,6 +87,18 @@ Public Class GearTests
                    ChooseGems(main.OffhandGemButt, True, "Reckless Ember Stone")
                    Assert.Equal("91006;0;0", CurrentGems("OffHand"))
                    Assert.Equal(321 + 40 + 20 + 20 + 168 + 20, IntFromGear)
+
+                   ' A typed name that is no stored gem leaves its socket empty, and the selector
+                   ' opens again.
+                   Ui.Answer = Sub(d)
+                                   Dim selector As GemSelector = d
+                                   selector.Gem0Combo.Text = "Unheard-of Stone"
+                                   selector.GemAcceptButton.PerformClick()
+                               End Sub
+                   main.ChestGemButt.PerformClick()
+                   Assert.Equal("0;91004;0", CurrentGems("Chest"))
+                   ChooseGems(main.ChestGemButt, True, "Brilliant Cinder Stone")
+                   Assert.Equal("91001;91004;0", CurrentGems("Chest"))
                End Sub)
     End Sub
 
@@ -148,6 +160,9 @@ Public Class GearTests
                    Assert.Equal(crit + 2, CDec(main.CritPercent.Text))
                    main.Talent_Acuity.Text = "3"
                    Assert.Equal(crit + 5, CDec(main.CritPercent.Text))
+                   ' An empty extra crit box adds nothing and takes nothing away.
+                   main.AddCritPerc.Text = ""
+                   Assert.Equal(crit + 5, CDec(main.CritPercent.Text))
                End Sub)
     End Sub
 
@@ -181,7 +196,20 @@ Public Class GearTests
                    main.SetDeleteButton.PerformClick()
                    Assert.False(GearSetHash.Contains("Raid"))
                    Assert.DoesNotContain("Raid", main.SetCombo.Items.Cast(Of String))
-                   Assert.Equal({"Head Gem Selection", "Head Enchant Selection", "Set saved", "Set deleted"}, Ui.Shown)
+                   ' Load with the deleted name still in the box keeps what is worn.
+                   main.SetLoadButton.PerformClick()
+                   Assert.Equal("Helm of the Stormcaller", main.HeadCombo.Text)
+                   Assert.Equal("91007;91002;0", CurrentGems("Head"))
+
+                   ' The fields' separators are left out of a set's name.
+                   main.SetCombo.Text = "Raid.2, alt"
+                   main.SetSaveButton.PerformClick()
+                   main.HeadCombo.Text = "Cowl of Rising Tides"
+                   main.SetLoadButton.PerformClick()
+                   Assert.Equal("Raid2 alt", main.SetCombo.Text)
+                   Assert.Equal("Helm of the Stormcaller", main.HeadCombo.Text)
+                   Assert.Equal(sheet, main.SpellPower.Text)
+                   Assert.Equal({"Head Gem Selection", "Head Enchant Selection", "Set saved", "Set deleted", "Set saved"}, Ui.Shown)
                End Sub)
     End Sub
 

@@ -7,6 +7,8 @@ Public Class ImportTests
         main.RealmSelect.Text = realm
         main.ZoneSelect.Text = zone
         main.ImportButton.PerformClick()
+        ' A second click while the import runs is let go.
+        main.ImportButton.PerformClick()
         Ui.WaitFor(Function() Ui.Shown.Count > 0)
     End Sub
 
@@ -140,6 +142,23 @@ Public Class ImportTests
                    Assert.Equal("91001;Brilliant Cinder Stone;0;0;0;0;0;40;0;0;0", GemHash_Name("Brilliant Cinder Stone"))
                    Assert.Contains("Attempting to reimport: Brilliant Cinder Stone (ID:91001)...Failed.  Preserving existing item.", main.TextBox1.Text)
                    Assert.Equal(GemHash_Name.Count, File.ReadAllLines("Data/gem.data").Length)
+
+                   ' A new gem whose name a stored gem holds is kept beside it, as name (id).
+                   Dim rigid As String = "91002;Sparkling Tide Stone;1;0;0;40;0;0;0;0;0"
+                   GemHash_Id("91002") = rigid
+                   GemHash_Name.Remove("Rigid Tide Stone")
+                   GemHash_Name("Sparkling Tide Stone") = rigid
+                   Ui.Answer = Sub(d)
+                                   Dim importer As ItemImporter_Gem = d
+                                   importer.GemTextBox.Text = "95001"
+                                   importer.GemImportButton.PerformClick()
+                               End Sub
+                   main.GemToolStripMenuItem1.PerformClick()
+                   Assert.Equal(rigid, GemHash_Name("Sparkling Tide Stone"))
+                   Assert.Equal(GemHash_Id("95001"), GemHash_Name("Sparkling Tide Stone (95001)"))
+                   Assert.Contains("Sparkling Tide Stone (95001)", main.DefBlueGem.Items.Cast(Of String))
+                   Assert.Contains(rigid, File.ReadAllLines("Data/gem.data"))
+                   Assert.Contains(GemHash_Id("95001"), File.ReadAllLines("Data/gem.data"))
                End Sub)
     End Sub
 

@@ -19,6 +19,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub StartListsBothOfTwoItemsThatShareAName()
+        Ui.Run(Sub()
+                   Dim main As Form1 = Ui.Start(Sub()
+                                                    Dim lines As List(Of String) = File.ReadAllLines("Data/gear.data").ToList
+                                                    lines.Insert(1, Replace(lines(0), ";90001;", ";90009;"))
+                                                    File.WriteAllLines("Data/gear.data", lines)
+                                                End Sub)
+                   Assert.Empty(Ui.Shown)
+                   Assert.Contains("Helm of the Stormcaller (90009)", main.HeadCombo.Items.Cast(Of String))
+                   Assert.Contains("Totem of Embers", main.RelicCombo.Items.Cast(Of String))
+                   main.HeadCombo.Text = "Helm of the Stormcaller (90009)"
+                   Assert.Equal("90009", Split(CurrentGear("Head"), ";")(1))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheAssemblysNameAndVersionAndOkClosesIt()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.Start()

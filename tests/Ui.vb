@@ -61,15 +61,16 @@ Public Module Ui
 
     ''' <summary>
     ''' Starts the program as its start does, in a new folder that holds a copy of the shipped Data,
-    ''' and returns the main window once it is loaded.
+    ''' and returns the main window once it is loaded. A prepare action may change that Data first.
     ''' </summary>
-    Public Function Start() As Form1
+    Public Function Start(Optional ByVal prepare As Action = Nothing) As Form1
         Dim folder As String = Path.Combine(Path.GetTempPath, "elemental2-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Path.Combine(folder, "Data"))
         For Each file As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data"))
             IO.File.Copy(file, Path.Combine(folder, "Data", Path.GetFileName(file)))
         Next
         Environment.CurrentDirectory = folder
+        If prepare IsNot Nothing Then prepare()
         For Each field As FieldInfo In GetType(Variables).GetFields
             If TypeOf field.GetValue(Nothing) Is Hashtable Then DirectCast(field.GetValue(Nothing), Hashtable).Clear()
             If field.Name.EndsWith("FromGear") Then field.SetValue(Nothing, 0)
