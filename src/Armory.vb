@@ -184,13 +184,14 @@ Public Module Armory
     Private Function storeRecord(ByVal record As String, ByVal ids As Hashtable, ByVal names As Hashtable, _
                                  ByVal nameField As Integer, ByVal path As String) As String
         Dim fields() As String = Split(record, ";")
-        If ids.Contains(fields(nameField - 1)) Then
-            Dim oldName As String = Split(ids(fields(nameField - 1)), ";")(nameField)
-            If names(oldName) <> ids(fields(nameField - 1)) Then oldName &= " (" & fields(nameField - 1) & ")"
+        Dim id As String = fields(nameField - 1)
+        If ids.Contains(id) Then
+            Dim oldName As String = Split(ids(id), ";")(nameField)
+            If names(oldName) <> ids(id) Then oldName &= " (" & id & ")"
             names.Remove(oldName)
         End If
-        If names.Contains(fields(nameField)) Then fields(nameField) &= " (" & fields(nameField - 1) & ")"
-        ids(fields(nameField - 1)) = record
+        If names.Contains(fields(nameField)) Then fields(nameField) &= " (" & id & ")"
+        ids(id) = record
         names(fields(nameField)) = record
         writeData(path, names)
         Return record
