@@ -127,15 +127,15 @@ Public Module Other
         Dim CLcastTime As Decimal
         Dim CLCooldown As Integer
         Dim ESLastCast As Decimal
-        Dim FSring As Byte
+        Dim FlameShockActive As Byte
         Dim FSDoTTime As Decimal
         Dim FSAppliedTime As Decimal
         Dim FSClearcast As Integer
         Dim ShockCooldown As Integer
         Dim FSTickTime As Decimal
         Dim GCDcastTime As Decimal
-        Dim GCDFIRST As Decimal
-        Dim FlameShockUptime As Decimal
+        Dim eleOathBonus As Decimal
+        Dim ShockLockoutEnd As Decimal
         Dim FulmCharge As Integer
         Dim FulmCooldownstart As Decimal
         Dim RollingThunderstart As Decimal
@@ -162,7 +162,7 @@ Public Module Other
         Dim LvBSpells As String()
 
         'set spell hit, crit values - lazy loading here.
-        Dim spellDelay As Decimal = getHitValue()
+        Dim missChance As Decimal = getHitValue()
 
         LBSpells = Split(CStr(Variables.Spells.Item("LB85")), ",")
         LvBSpells = Split(CStr(Variables.Spells.Item("LvB85")), ",")
@@ -188,7 +188,7 @@ Public Module Other
         clearcastingvalue = 0
         clearcastingstate = 0
         clearcastingstart = 0
-        GCDFIRST = 1.1
+        eleOathBonus = 1.1
         Dim LBcast0 As Decimal = getHastedCast(StoredLBCast, 0, extraHaste)
         Dim FScast0 As Decimal = getHastedCast(StoredFSGCD, 0, extraHaste)
         Dim LvBcast0 As Decimal = getHastedCast(StoredLvBCast, 0, extraHaste)
@@ -235,11 +235,11 @@ Public Module Other
         CLCooldown = 3
         ShockCooldown = 6
         UECooldown = 15
-        FlameShockUptime = 0
+        ShockLockoutEnd = 0
         FulmCharge = 3
         RollingThunderstart = 0
         FulmCooldownstart = 0
-        FSring = 0
+        FlameShockActive = 0
         FSDoTTime = 0
         FSClearcast = 0
         Dim UEBuff As Byte = 0
@@ -300,8 +300,8 @@ Public Module Other
             ' more interval: applied at 10.000 with a 3.00 s interval, ticks land at 13, 16, 19
             ' and so on. The record "5,damage,crit,clearcast,time" matches the fields
             ' parseSimulationResults reads for code 5.
-            If FSring = 1 And FSDoTTime + FSAppliedTime + FSTickTime <= TimePassed Then
-                Dim FSDoTDamage As String() = Spells.doFlameShockDoT(FSSpells(3), StoredSpellDmg + spellDmgBonus, FSClearcast, GCDFIRST)
+            If FlameShockActive = 1 And FSDoTTime + FSAppliedTime + FSTickTime <= TimePassed Then
+                Dim FSDoTDamage As String() = Spells.doFlameShockDoT(FSSpells(3), StoredSpellDmg + spellDmgBonus, FSClearcast, eleOathBonus)
                 rawDamage.Add("5," & FSDoTDamage(0) & "," & FSDoTDamage(1) & "," & clearcastingstate & "," & FSAppliedTime + FSDoTTime + FSTickTime)
                 FSDoTTime = FSDoTTime + FSTickTime
                 If TalentsHash("LavaSurge") <> "0" And LvBCheck = 1 Then
@@ -336,9 +336,9 @@ Public Module Other
             End If
             ' The debuff ends StoredFSDoTTime after application, an unhasted duration, while the
             ' tick interval above is hasted, so more haste fits more ticks into the same window.
-            If FSring = 1 And FSAppliedTime + StoredFSDoTTime <= TimePassed Then
+            If FlameShockActive = 1 And FSAppliedTime + StoredFSDoTTime <= TimePassed Then
                 rawDamage.Add("11")
-                FSring = 0
+                FlameShockActive = 0
                 FSDoTTime = 0
             End If
             ' Once the busy window has passed, zero marks the caster as idle and free to choose
@@ -353,38 +353,38 @@ Public Module Other
                 ' Priority order: Flame Shock, Earth Shock, Unleash Elements, Lava Burst, Chain
                 ' Lightning, Lightning Bolt. Only the first branch whose conditions hold is taken,
                 ' and only while idle, so at most one action starts per tick. Flame Shock and
-                ' Earth Shock both set FlameShockUptime, a shared 6-second shock lockout.
-                If FSCheck = 1 And FSring = 0 And FlameShockUptime <= TimePassed And (FSAppliedTime = 0 Or FSAppliedTime + StoredFSDoTTime <= TimePassed Or FSAppliedTime + ShockCooldown <= TimePassed) Then
+                ' Earth Shock both set ShockLockoutEnd, the end of a shared 6-second shock lockout.
+                If FSCheck = 1 And FlameShockActive = 0 And ShockLockoutEnd <= TimePassed And (FSAppliedTime = 0 Or FSAppliedTime + StoredFSDoTTime <= TimePassed Or FSAppliedTime + ShockCooldown <= TimePassed) Then
                     rawDamage.Add("99,Flame Shock," & TimePassed)
                     If clearcastingstate = 1 Then
                         FSClearcast = 1
                     Else
                         FSClearcast = 0
                     End If
-                    Spells.doFlameShock(spellDelay, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, FSring, GCDFIRST, FSSpells(0), FSSpells(1))
+                    Spells.doFlameShock(missChance, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, FlameShockActive, eleOathBonus, FSSpells(0), FSSpells(1))
                     FSAppliedTime = TimePassed
-                    FlameShockUptime = TimePassed + 6
+                    ShockLockoutEnd = TimePassed + 6
                     ' Instants hold the caster for the global cooldown plus instant latency. Hard
                     ' casts below split this: damage lands at castCompleteTime, while the next
                     ' choice waits for the cast time plus normal latency.
                     nextActionTime = GCDcastTime + StoredInstantLatency + TimePassed
-                ElseIf ESCheck = 1 And FulmCharge >= StoredFulmCharge And FlameShockUptime <= TimePassed And (ESLastCast = 0 Or ESLastCast + 6 <= TimePassed) And (FSCheck = 0 Or FSring = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= TimePassed) Then
+                ElseIf ESCheck = 1 And FulmCharge >= StoredFulmCharge And ShockLockoutEnd <= TimePassed And (ESLastCast = 0 Or ESLastCast + 6 <= TimePassed) And (FSCheck = 0 Or FlameShockActive = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= TimePassed) Then
                     rawDamage.Add("99,Earth Shock," & TimePassed)
-                    Spells.doEarthShock(spellDelay, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, GCDFIRST, ESSpells(0), ESSpells(1))
+                    Spells.doEarthShock(missChance, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, ESSpells(0), ESSpells(1))
                     ESLastCast = TimePassed
-                    FlameShockUptime = TimePassed + 6
+                    ShockLockoutEnd = TimePassed + 6
                     nextActionTime = GCDcastTime + StoredInstantLatency + TimePassed
                     If TalentsHash("Fulmination") = 1 Then
-                        Spells.doFulmination(spellDelay, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, GCDFIRST, FulmSpells(0), FulmSpells(1), FulmCharge, RollingThunderstart)
+                        Spells.doFulmination(missChance, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, FulmSpells(0), FulmSpells(1), FulmCharge, RollingThunderstart)
                         ' Charges drop back to 3, the value they start from, and the Rolling
                         ' Thunder start time is cleared.
                         FulmCharge = 3
                         FulmCooldownstart = TimePassed
                         RollingThunderstart = 0
                     End If
-                ElseIf UECheck = 1 And UEBuff = 0 And (FSCheck = 0 Or FSring = 1) And (LvBCooldownstart = 0 Or LvBCooldownstart + 8 <= TimePassed) And (UECooldownstart = 0 Or UECooldownstart + UECooldown <= TimePassed) Then
+                ElseIf UECheck = 1 And UEBuff = 0 And (FSCheck = 0 Or FlameShockActive = 1) And (LvBCooldownstart = 0 Or LvBCooldownstart + 8 <= TimePassed) And (UECooldownstart = 0 Or UECooldownstart + UECooldown <= TimePassed) Then
                     rawDamage.Add("99,Unleash Elements," & TimePassed)
-                    Spells.doUnleashElements(spellDelay, TimePassed, clearcastingvalue, clearcastingstate, UEBuff, GCDFIRST, UESpells(0), UESpells(1))
+                    Spells.doUnleashElements(missChance, TimePassed, clearcastingvalue, clearcastingstate, UEBuff, eleOathBonus, UESpells(0), UESpells(1))
                     UECooldownstart = TimePassed
                     nextActionTime = UEcastTime + StoredInstantLatency + TimePassed
                 ElseIf LvBCheck = 1 And (LvBCooldownstart = 0 Or LvBCooldownstart + 8 <= TimePassed Or LavaSurgeProc = 1) And FSAppliedTime + StoredFSDoTTime - LvBcastTime > TimePassed Then
@@ -413,39 +413,39 @@ Public Module Other
                 ' afterwards keeps a cast from resolving twice.
                 If pendingSpell = 1 Then
                     'Lightning Bolt
-                    Spells.doLightningBolt(spellDelay, 0, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, GCDFIRST, LBSpells(0), LBSpells(1), spellDmgBonus)
+                    Spells.doLightningBolt(missChance, 0, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, LBSpells(0), LBSpells(1), spellDmgBonus)
                     Spells.doRollingThunder(FulmCharge, RollingThunderstart, TimePassed, FulmCooldownstart)
 
                     ' Overload roll: an integer from 1 to 100 against StoredEleOverChance, so a
                     ' 27.16 percent chance passes on 27 of the 100 values.
-                    Dim StoredChance As Integer = RandomNumber(1, 100)
-                    If StoredChance <= StoredEleOverChance Then
-                        Spells.doLightningBolt(spellDelay, 4, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, GCDFIRST, LBSpells(0), LBSpells(1), spellDmgBonus)
+                    Dim overloadRoll As Integer = RandomNumber(1, 100)
+                    If overloadRoll <= StoredEleOverChance Then
+                        Spells.doLightningBolt(missChance, 4, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, LBSpells(0), LBSpells(1), spellDmgBonus)
                         Spells.doRollingThunder(FulmCharge, RollingThunderstart, TimePassed, FulmCooldownstart)
                     End If
                 ElseIf pendingSpell = 2 Then
                     'Chain Lightning
-                    Spells.doChainLightning(spellDelay, 3, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, GCDFIRST, CLSpells(0), CLSpells(1), spellDmgBonus)
+                    Spells.doChainLightning(missChance, 3, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, CLSpells(0), CLSpells(1), spellDmgBonus)
                     ' The 3-second cooldown is timed from when the cast lands, not from when it
                     ' began.
                     CLLastCast = TimePassed
                     Spells.doRollingThunder(FulmCharge, RollingThunderstart, TimePassed, FulmCooldownstart)
 
-                    Dim StoredChance As Integer = RandomNumber(1, 100)
-                    If StoredChance <= StoredEleOverChance Then
-                        Spells.doChainLightning(spellDelay, 4, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, GCDFIRST, CLSpells(0), CLSpells(1), spellDmgBonus)
+                    Dim overloadRoll As Integer = RandomNumber(1, 100)
+                    If overloadRoll <= StoredEleOverChance Then
+                        Spells.doChainLightning(missChance, 4, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, CLSpells(0), CLSpells(1), spellDmgBonus)
                         Spells.doRollingThunder(FulmCharge, RollingThunderstart, TimePassed, FulmCooldownstart)
                     End If
                 ElseIf pendingSpell = 3 Then
                     'Lava Burst
-                    Spells.doLavaBurst(spellDelay, 1, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, FSring, GCDFIRST, UEBuff, LvBSpells(0), LvBSpells(1))
+                    Spells.doLavaBurst(missChance, 1, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, FlameShockActive, eleOathBonus, UEBuff, LvBSpells(0), LvBSpells(1))
                     ' The Lava Burst cooldown, and so the Lava Surge saving above, is also
                     ' measured from completion.
                     LvBCooldownstart = TimePassed
 
-                    Dim StoredChance As Integer = RandomNumber(1, 100)
-                    If StoredChance <= StoredEleOverChance Then
-                        Spells.doLavaBurst(spellDelay, 4, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, FSring, GCDFIRST, UEBuff, LvBSpells(0), LvBSpells(1))
+                    Dim overloadRoll As Integer = RandomNumber(1, 100)
+                    If overloadRoll <= StoredEleOverChance Then
+                        Spells.doLavaBurst(missChance, 4, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, FlameShockActive, eleOathBonus, UEBuff, LvBSpells(0), LvBSpells(1))
                     End If
                 End If
                 pendingSpell = 0
@@ -501,7 +501,7 @@ Public Module Other
         Dim LvBCooldown As Decimal
         Dim LBcastTime As Decimal
         Dim GCDcastTime As Decimal
-        Dim FSring As Integer
+        Dim FlameShockActive As Integer
         Dim FSAppliedTime As Decimal
         Dim FSDoTTime As Decimal
         Dim FStime As Decimal
@@ -618,7 +618,7 @@ Public Module Other
         ' Nine slots, indexed as in the legend below.
         spellDamage = New Integer(8) {}
         spellCasts = New Integer(8) {}
-        FSring = 0
+        FlameShockActive = 0
         FSDoTTime = 0
         Dim UEBuff As Byte = 0
         heroismCheck = 0
@@ -683,13 +683,13 @@ Public Module Other
             If UEBuff = 1 And UELastCast + 15 <= spellTimePassed Then
                 UEBuff = 0
             End If
-            If FSring = 1 And FSDoTTime + FSAppliedTime + FSTickTime <= spellTimePassed Then
+            If FlameShockActive = 1 And FSDoTTime + FSAppliedTime + FSTickTime <= spellTimePassed Then
                 spellCasts(5) += 1
                 spellDamage(5) += FSTickval
                 FSDoTTime = FSDoTTime + FSTickTime
             End If
-            If FSring = 1 And FSAppliedTime + FStime <= spellTimePassed Then
-                FSring = 0
+            If FlameShockActive = 1 And FSAppliedTime + FStime <= spellTimePassed Then
+                FlameShockActive = 0
                 FSDoTTime = 0
             End If
             If nextActionTime <= spellTimePassed Then
@@ -701,14 +701,14 @@ Public Module Other
             If nextActionTime = 0 And pendingSpell = 0 Then
                 ' In the model every cast must also finish by FightTime, so no partial cast is
                 ' credited.
-                If FSCheck = 1 And (FSAppliedTime = 0 Or FSAppliedTime + FStime <= spellTimePassed) And FSring = 0 And spellTimePassed + GCDcastTime <= FightTime Then
+                If FSCheck = 1 And (FSAppliedTime = 0 Or FSAppliedTime + FStime <= spellTimePassed) And FlameShockActive = 0 And spellTimePassed + GCDcastTime <= FightTime Then
                     spellDamage(2) += FSval
                     FSAppliedTime = spellTimePassed
                     ShockLastCast = spellTimePassed
                     spellCasts(2) += 1
-                    FSring = 1
+                    FlameShockActive = 1
                     nextActionTime = GCDcastTime + StoredInstantLatency + spellTimePassed
-                ElseIf ESCheck = 1 And ShockLastCast + 6 <= spellTimePassed And ESLastCast + StoredRollingRamp <= spellTimePassed And (FSCheck = 0 Or FSring = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= spellTimePassed) Then
+                ElseIf ESCheck = 1 And ShockLastCast + 6 <= spellTimePassed And ESLastCast + StoredRollingRamp <= spellTimePassed And (FSCheck = 0 Or FlameShockActive = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= spellTimePassed) Then
                     ' Earth Shock waits StoredRollingRamp seconds after the previous one, and 6
                     ' seconds after any shock. Each Earth Shock also credits one Fulmination hit;
                     ' Fulmination has no cast count of its own, and the report uses the Earth
@@ -719,7 +719,7 @@ Public Module Other
                     ShockLastCast = spellTimePassed
                     spellCasts(7) += 1
                     nextActionTime = GCDcastTime + StoredInstantLatency + spellTimePassed
-                ElseIf UECheck = 1 And UEBuff = 0 And (FSCheck = 0 Or FSring = 1) And (LvBLastCast = 0 Or LvBLastCast + UEcastTime <= spellTimePassed) And (UELastCast = 0 Or UELastCast + UECooldown <= spellTimePassed) Then
+                ElseIf UECheck = 1 And UEBuff = 0 And (FSCheck = 0 Or FlameShockActive = 1) And (LvBLastCast = 0 Or LvBLastCast + UEcastTime <= spellTimePassed) And (UELastCast = 0 Or UELastCast + UECooldown <= spellTimePassed) Then
                     ' Unleash Elements waits one Unleash Elements global cooldown after the last
                     ' Lava Burst, as well as its own 15-second cooldown.
                     spellDamage(6) += ULval
@@ -858,8 +858,7 @@ Public Module Other
     End Function
 
     ''' <summary>
-    ''' Returns the miss chance in percent, not a hit chance. The simulation stores it as spellDelay
-    ''' and the model as missChance.
+    ''' Returns the miss chance in percent, not a hit chance. Both runs store it as missChance.
     ''' </summary>
     Public Function getHitValue() As Decimal
         Dim spellHitMod As Decimal = 0
