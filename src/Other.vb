@@ -199,11 +199,11 @@ Public Module Other
 
         ' Hasted casts and global cooldowns are floored at 1 second. The tick interval and the DoT
         ' duration are not floored.
-        If CDbl(LBcast0) < 1 Then LBcast0 = 1
-        If CDbl(FScast0) < 1 Then FScast0 = 1
-        If CDbl(LvBcast0) < 1 Then LvBcast0 = 1
-        If CDbl(CLcast0) < 1 Then CLcast0 = 1
-        If CDbl(UEcast0) < 1 Then UEcast0 = 1
+        If LBcast0 < 1 Then LBcast0 = 1
+        If FScast0 < 1 Then FScast0 = 1
+        If LvBcast0 < 1 Then LvBcast0 = 1
+        If CLcast0 < 1 Then CLcast0 = 1
+        If UEcast0 < 1 Then UEcast0 = 1
 
         Dim LBcast1 As Decimal = getHastedCast(StoredLBCast, 1, extraHaste)
         Dim FScast1 As Decimal = getHastedCast(StoredFSGCD, 1, extraHaste)
@@ -213,11 +213,11 @@ Public Module Other
         Dim FSDoT1 As Decimal = getHastedCast(StoredFSDoTTime, 1, extraHaste)
         Dim ESCast1 As Decimal = getHastedCast(3, 1, extraHaste)
 
-        If CDbl(LBcast1) < 1 Then LBcast1 = 1
-        If CDbl(FScast1) < 1 Then FScast1 = 1
-        If CDbl(LvBcast1) < 1 Then LvBcast1 = 1
-        If CDbl(CLcast1) < 1 Then CLcast1 = 1
-        If CDbl(UEcast1) < 1 Then UEcast1 = 1
+        If LBcast1 < 1 Then LBcast1 = 1
+        If FScast1 < 1 Then FScast1 = 1
+        If LvBcast1 < 1 Then LvBcast1 = 1
+        If CLcast1 < 1 Then CLcast1 = 1
+        If UEcast1 < 1 Then UEcast1 = 1
 
         ' With StoredGoSCheck set, the shock global cooldown is exactly 1 second whether Heroism
         ' is up or not.
@@ -562,11 +562,11 @@ Public Module Other
         Dim FSDoT0 As Decimal = getHastedCast(StoredFSDoTTime, 0, extraHaste)
         Dim ESCast0 As Decimal = getHastedCast(3, 0, extraHaste)
 
-        If CDbl(LBcast0) < 1 Then LBcast0 = 1
-        If CDbl(FScast0) < 1 Then FScast0 = 1
-        If CDbl(LvBcast0) < 1 Then LvBcast0 = 1
-        If CDbl(CLcast0) < 1 Then CLcast0 = 1
-        If CDbl(UEcast0) < 1 Then UEcast0 = 1
+        If LBcast0 < 1 Then LBcast0 = 1
+        If FScast0 < 1 Then FScast0 = 1
+        If LvBcast0 < 1 Then LvBcast0 = 1
+        If CLcast0 < 1 Then CLcast0 = 1
+        If UEcast0 < 1 Then UEcast0 = 1
 
         Dim LBcast1 As Decimal = getHastedCast(StoredLBCast, 1, extraHaste)
         Dim FScast1 As Decimal = getHastedCast(StoredFSGCD, 1, extraHaste)
@@ -576,11 +576,11 @@ Public Module Other
         Dim FSDoT1 As Decimal = getHastedCast(StoredFSDoTTime, 1, extraHaste)
         Dim ESCast1 As Decimal = getHastedCast(3, 1, extraHaste)
 
-        If CDbl(LBcast1) < 1 Then LBcast1 = 1
-        If CDbl(FScast1) < 1 Then FScast1 = 1
-        If CDbl(LvBcast1) < 1 Then LvBcast1 = 1
-        If CDbl(CLcast1) < 1 Then CLcast1 = 1
-        If CDbl(UEcast1) < 1 Then UEcast1 = 1
+        If LBcast1 < 1 Then LBcast1 = 1
+        If FScast1 < 1 Then FScast1 = 1
+        If LvBcast1 < 1 Then LvBcast1 = 1
+        If CLcast1 < 1 Then CLcast1 = 1
+        If UEcast1 < 1 Then UEcast1 = 1
 
         If StoredGoSCheck = 1 Then
             FScast0 = 1
@@ -828,26 +828,24 @@ Public Module Other
     'takes spell casttime, heroism factor, spellhaste (spellhaste as an integer)
     Public Function getHastedCast(ByVal casttime, ByVal heroism, ByVal extraHaste) As Decimal
         'Lightning Bolt/Chain Lightning/Earth Shock
-        Dim WoACheck As Decimal = 1.0
+        Dim WoAFactor As Decimal = 1.0
         If StoredWoACheck = 1 Then
-            WoACheck = 1.05
+            WoAFactor = 1.05
         End If
-        Dim HeroismCheck As Decimal = 1.0
+        Dim HeroismFactor As Decimal = 1.0
         If heroism = 1 Then
-            HeroismCheck = 1.3
+            HeroismFactor = 1.3
         End If
 
         Dim hasteRate As Decimal = 1
-        Dim hasteCheck As Object
-        ' StoredHasteRate is compared with "0" under late binding. With no rating and no extra
-        ' haste, the rate stays 1 and the cast time is divided only by the buff factors.
-        If Not StoredHasteRate = "0" Or extraHaste <> 0 Then
-            hasteCheck = StoredHasteRate + extraHaste
-            hasteRate = Math.Round(hasteCheck / Variables.Ratings.Item("Haste85"), 3)
+        ' With no rating and no extra haste, the rate stays 1 and the cast time is divided only by
+        ' the buff factors.
+        If StoredHasteRate <> 0 Or extraHaste <> 0 Then
+            hasteRate = Math.Round((StoredHasteRate + extraHaste) / Variables.Ratings.Item("Haste85"), 3)
             hasteRate = (hasteRate / 100) + 1
         End If
 
-        Dim hastedCastFraction As Decimal = WoACheck * HeroismCheck
+        Dim hastedCastFraction As Decimal = WoAFactor * HeroismFactor
         ' Worked example: 1281 haste rating / 128.05 = 10.004 percent, so hasteRate is 1.10004. A
         ' 2.5 s cast with Wrath of Air (1.05) and Heroism (1.3) gives 2.5 / 1.10004 / 1.365 =
         ' 1.66; without either buff it gives 2.27. Results are rounded to hundredths, with halves
@@ -902,7 +900,6 @@ Public Module Other
         If hitThreshold < 100 Then
             Static rng As New System.Random
             Dim RNGvalue As Decimal = Math.Round(rng.NextDouble, 4) * 100
-            RNGvalue = Math.Round(rng.NextDouble, 4) * 100
 
             If RNGvalue > hitThreshold Then
                 hitCheck = 0
@@ -1308,63 +1305,63 @@ Public Module Other
         ' rawDamage(0) must be the summary record written by doModelRun.
         Dim spellSplit() As String = Split(rawDamage(0).ToString, ",")
         ' Total damage is the sum of summary fields 4, 7, 10, 12, 15, 17, 19, 22 and 24.
-        Dim spellNameInt As Integer = CInt(spellSplit(4)) + CInt(spellSplit(7)) + CInt(spellSplit(10)) + CInt(spellSplit(12)) + CInt(spellSplit(15)) + CInt(spellSplit(17)) + CInt(spellSplit(19)) + CInt(spellSplit(22)) + CInt(spellSplit(24))
+        Dim totalDamage As Integer = CInt(spellSplit(4)) + CInt(spellSplit(7)) + CInt(spellSplit(10)) + CInt(spellSplit(12)) + CInt(spellSplit(15)) + CInt(spellSplit(17)) + CInt(spellSplit(19)) + CInt(spellSplit(22)) + CInt(spellSplit(24))
 
-        Form1.TextBox1.AppendText("Total damage done: " & spellNameInt & vbCrLf)
+        Form1.TextBox1.AppendText("Total damage done: " & totalDamage & vbCrLf)
         Form1.TextBox1.AppendText("Actual time spent: " & spellSplit(0) & " seconds" & vbCrLf)
         Form1.TextBox1.AppendText("Time spent doing nothing: " & spellSplit(25) & " seconds" & vbCrLf & vbCrLf)
 
         'get % of total damage
         If Not spellSplit(4) = "0" Then
-            Dim calc1 As Double = Math.Round(((CInt(spellSplit(4)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Lightning Bolt damage done: " & spellSplit(4) & " - " & spellSplit(5) & " bolts fired (" & spellSplit(4) / spellSplit(5) & " dmg avg - " & spellSplit(6) & " cast time) (" & calc1 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(4)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Lightning Bolt damage done: " & spellSplit(4) & " - " & spellSplit(5) & " bolts fired (" & spellSplit(4) / spellSplit(5) & " dmg avg - " & spellSplit(6) & " cast time) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(12) = "0" Then
-            Dim calc2 As Double = Math.Round(((CInt(spellSplit(12)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Lava Burst damage done: " & spellSplit(12) & " - " & spellSplit(13) & " bolts fired (" & spellSplit(12) / spellSplit(13) & " dmg avg - " & spellSplit(14) & " cast time) (" & calc2 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(12)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Lava Burst damage done: " & spellSplit(12) & " - " & spellSplit(13) & " bolts fired (" & spellSplit(12) / spellSplit(13) & " dmg avg - " & spellSplit(14) & " cast time) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(7) = "0" Then
-            Dim calc3 As Double = Math.Round(((CInt(spellSplit(7)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Chain Lightning damage done: " & spellSplit(7) & " - " & spellSplit(8) & " bolts fired (" & spellSplit(7) / spellSplit(8) & " dmg avg - " & spellSplit(9) & " cast time) (" & calc3 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(7)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Chain Lightning damage done: " & spellSplit(7) & " - " & spellSplit(8) & " bolts fired (" & spellSplit(7) / spellSplit(8) & " dmg avg - " & spellSplit(9) & " cast time) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(10) = "0" Then
-            Dim calc4 As Double = Math.Round(((CInt(spellSplit(10)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Flame Shock damage done: " & spellSplit(10) & " - " & spellSplit(11) & " applications (" & spellSplit(10) / spellSplit(11) & " dmg avg) (" & calc4 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(10)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Flame Shock damage done: " & spellSplit(10) & " - " & spellSplit(11) & " applications (" & spellSplit(10) / spellSplit(11) & " dmg avg) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(22) = "0" Then
-            Dim calc5 As Double = Math.Round(((CInt(spellSplit(22)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Earth Shock damage done: " & spellSplit(22) & " - " & spellSplit(23) & " casts (" & spellSplit(22) / spellSplit(23) & " dmg avg) (" & calc5 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(22)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Earth Shock damage done: " & spellSplit(22) & " - " & spellSplit(23) & " casts (" & spellSplit(22) / spellSplit(23) & " dmg avg) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(24) = "0" Then
-            Dim calc6 As Double = Math.Round(((CInt(spellSplit(24)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Fulmination damage done: " & spellSplit(24) & " - " & spellSplit(23) & " casts (" & spellSplit(24) / spellSplit(23) & " dmg avg) (" & calc6 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(24)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Fulmination damage done: " & spellSplit(24) & " - " & spellSplit(23) & " casts (" & spellSplit(24) / spellSplit(23) & " dmg avg) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(15) = "0" Then
-            Dim calc7 As Double = Math.Round(((CInt(spellSplit(15)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Elemental Overload damage done (estimated): " & spellSplit(15) & " - " & spellSplit(16) & " bolts fired (" & Math.Round(spellSplit(15) / spellSplit(16), 0) & " dmg avg) (" & calc7 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(15)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Elemental Overload damage done (estimated): " & spellSplit(15) & " - " & spellSplit(16) & " bolts fired (" & Math.Round(spellSplit(15) / spellSplit(16), 0) & " dmg avg) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(19) = "0" Then
-            Dim calc8 As Double = Math.Round(((CInt(spellSplit(19)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Unleash Elements damage done: " & spellSplit(19) & " - " & spellSplit(20) & " casts (" & spellSplit(19) / spellSplit(20) & " dmg avg - " & spellSplit(21) & " cast time) (" & calc8 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(19)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Unleash Elements damage done: " & spellSplit(19) & " - " & spellSplit(20) & " casts (" & spellSplit(19) / spellSplit(20) & " dmg avg - " & spellSplit(21) & " cast time) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         If Not spellSplit(17) = "0" Then
-            Dim calc9 As Double = Math.Round(((CInt(spellSplit(17)) / CInt(spellNameInt)) * 100), 2)
-            Form1.TextBox1.AppendText("Flame Shock DoT damage done: " & spellSplit(17) & " - " & spellSplit(18) & " ticks (" & Math.Round(spellSplit(17) / spellSplit(18), 0) & " dmg avg) (" & calc9 & "% of total damage)" & vbCrLf)
+            Dim percentOfTotal As Double = Math.Round(((CInt(spellSplit(17)) / totalDamage) * 100), 2)
+            Form1.TextBox1.AppendText("Flame Shock DoT damage done: " & spellSplit(17) & " - " & spellSplit(18) & " ticks (" & Math.Round(spellSplit(17) / spellSplit(18), 0) & " dmg avg) (" & percentOfTotal & "% of total damage)" & vbCrLf)
         End If
 
         Form1.TextBox1.AppendText(vbCrLf)
 
         ' Model DPS divides by the elapsed loop time in field 0, which overshoots FightTime by one
         ' step, for example 300.001 for a 5-minute fight.
-        Form1.DPSforCycle.Text = Math.Round(spellNameInt / spellSplit(0))
+        Form1.DPSforCycle.Text = Math.Round(totalDamage / spellSplit(0))
         Form1.EffectiveCritRate.Text = spellSplit(1) & "%"
         ' The hit rate is stored as a fraction and shown as a percent: 0.9471 shows as 94.71%.
         Form1.EffectiveHitRate.Text = CDbl(spellSplit(2)) * 100 & "%"
@@ -1377,8 +1374,8 @@ Public Module Other
     Public Function parseTenResults()
         Dim rString As String = ""
         Dim spellSplit() As String = Split(rawDamage(0).ToString, ",")
-        Dim spellNameInt As Integer = CInt(spellSplit(4)) + CInt(spellSplit(7)) + CInt(spellSplit(10)) + CInt(spellSplit(12)) + CInt(spellSplit(15)) + CInt(spellSplit(17)) + CInt(spellSplit(19)) + CInt(spellSplit(22)) + CInt(spellSplit(24))
-        rString = Math.Round(spellNameInt / spellSplit(0))
+        Dim totalDamage As Integer = CInt(spellSplit(4)) + CInt(spellSplit(7)) + CInt(spellSplit(10)) + CInt(spellSplit(12)) + CInt(spellSplit(15)) + CInt(spellSplit(17)) + CInt(spellSplit(19)) + CInt(spellSplit(22)) + CInt(spellSplit(24))
+        rString = Math.Round(totalDamage / spellSplit(0))
         Return rString
     End Function
 
