@@ -84,22 +84,22 @@ Module Spells
         'To handle Lava Bursts.
         Dim hit As Short
         Dim rng, spelldmg As Integer
-        Dim LBHitMultiplier, critmult, critbonus As Decimal
+        Dim critdec, critmult, critbonus As Decimal
         hit = checkForHit(CDec(misspct))
         If hit = 1 Then
-            LBHitMultiplier = 1
-            ' An active Flame Shock makes Lava Burst always crit, and no crit roll is made. The
-            ' multiplier doubles as the crit flag: 2 means crit, and it is logged in that field.
+            critdec = 1
+            ' An active Flame Shock makes Lava Burst always crit, and no crit roll is made. As in
+            ' the other spells, 2 means crit, and it is logged in that field.
             If FlameShockActive = 1 Then
-                LBHitMultiplier = 2
+                critdec = 2
             Else
-                LBHitMultiplier = checkForCrit(StoredCritPerc, 1)
+                critdec = checkForCrit(StoredCritPerc, 1)
             End If
             rng = RandomNumber(splo, sphi)
             spelldmg = rng + (StoredSpellDmg * Coefficients("LvB"))
             spelldmg = spelldmg * (1 + TalentsHash("ElePrec"))
             spelldmg = spelldmg * (TalentsHash("Concuss") + TalentsHash("CallFla") + StoredGoLvBCheck)
-            If LBHitMultiplier = 2 Then
+            If critdec = 2 Then
                 'gotta handle crits.  normal crit check
                 critmult = 0.5
                 If StoredMetaCrit = 1 Then
@@ -122,8 +122,8 @@ Module Spells
             If overload = 4 Then
                 spelldmg = spelldmg * 0.75
             End If
-            rawDamage.Add(overload & "," & spelldmg.ToString & "," & LBHitMultiplier.ToString & "," & clearcastingstate & "," & currentTime)
-            If LBHitMultiplier = 2 And overload <> 4 Then
+            rawDamage.Add(overload & "," & spelldmg.ToString & "," & critdec.ToString & "," & clearcastingstate & "," & currentTime)
+            If critdec = 2 And overload <> 4 Then
                 If clearcastingstate = 0 Then
                     rawDamage.Add("6")
                 Else
@@ -300,14 +300,14 @@ Module Spells
     Sub doUnleashElements(ByVal misspct, ByVal currentTime, ByRef CLEARCAST, ByRef clearcastingstate, ByRef UnleashActive, ByVal eleoathbonus, ByVal splo, ByVal sphi)
         Dim hit As Short
         Dim rng, spelldmg As Integer
-        Dim CLhitmultiplier, critmult, critbonus As Decimal
+        Dim critdec, critmult, critbonus As Decimal
         hit = checkForHit(CDec(misspct))
         If hit = 1 Then
             rng = RandomNumber(splo, sphi)
             spelldmg = rng + (StoredSpellDmg * Coefficients("UE"))
             spelldmg = spelldmg * (1 + TalentsHash("ElePrec"))  'for Elemental Precision
-            CLhitmultiplier = checkForCrit(StoredCritPerc, 1)
-            If CLhitmultiplier = 2 Then
+            critdec = checkForCrit(StoredCritPerc, 1)
+            If critdec = 2 Then
                 critmult = 0.5
                 If StoredMetaCrit = 1 Then
                     critmult = 0.545
@@ -320,7 +320,7 @@ Module Spells
             If clearcastingstate = 1 Then
                 spelldmg = spelldmg * eleoathbonus
             End If
-            rawDamage.Add("14," & spelldmg.ToString & "," & CLhitmultiplier.ToString & "," & clearcastingstate & "," & currentTime)
+            rawDamage.Add("14," & spelldmg.ToString & "," & critdec.ToString & "," & clearcastingstate & "," & currentTime)
             'clearcasting check
             Dim CLtemp, CCStatetemp As Integer
             CLtemp = CLEARCAST
@@ -562,17 +562,16 @@ Module Spells
         spellDmgBaseHigh = spellDmgBaseHigh * TalentsHash("CurseOE")
         critDmgLow = critDmgLow * TalentsHash("CurseOE")
         critDmgHigh = critDmgHigh * TalentsHash("CurseOE")
-        Dim critMultiplier As Decimal
+        Dim clearcastMultiplier As Decimal
         Dim spellDmgCLMin, spellDmgCLMax, critDmgCLMin, critDmgCLMax As Integer
-        ' This 1.1 is the clearcasting factor used for the "With CC up" ranges, not a crit factor.
-        ' It is fixed here, while the simulation multiplies by eleoathbonus.
-        critMultiplier = 11 / 10
-        spellDmgCLMin = spellDmgBaseLow * critMultiplier
-        spellDmgCLMax = spellDmgBaseHigh * critMultiplier
-        critDmgCLMin = critDmgLow * critMultiplier
-        critDmgCLMax = critDmgHigh * critMultiplier
+        ' The clearcasting factor for the "With CC up" ranges is fixed here, while the simulation
+        ' multiplies by eleoathbonus.
+        clearcastMultiplier = 11 / 10
+        spellDmgCLMin = spellDmgBaseLow * clearcastMultiplier
+        spellDmgCLMax = spellDmgBaseHigh * clearcastMultiplier
+        critDmgCLMin = critDmgLow * clearcastMultiplier
+        critDmgCLMax = critDmgHigh * clearcastMultiplier
         Dim returnstring As String
-        returnstring = ""
         returnstring = "Lightning Bolt Damage: " & spellDmgBaseLow & " - " & spellDmgBaseHigh & " (With CC up: " & spellDmgCLMin & " - " & spellDmgCLMax & ")" & vbNewLine
         returnstring = returnstring & "Lightning Bolt Crit Damage: " & critDmgLow & " - " & critDmgHigh & " (With CC up: " & critDmgCLMin & " - " & critDmgCLMax & ")" & vbNewLine
         Return returnstring
@@ -600,15 +599,14 @@ Module Spells
         spellDmgBaseHigh = spellDmgBaseHigh * TalentsHash("CurseOE")
         critDmgLow = critDmgLow * TalentsHash("CurseOE")
         critDmgHigh = critDmgHigh * TalentsHash("CurseOE")
-        Dim critMultiplier As Decimal
+        Dim clearcastMultiplier As Decimal
         Dim spellDmgCLMin, spellDmgCLMax, critDmgCLMin, critDmgCLMax As Integer
-        critMultiplier = 11 / 10
-        spellDmgCLMin = spellDmgBaseLow * critMultiplier
-        spellDmgCLMax = spellDmgBaseHigh * critMultiplier
-        critDmgCLMin = critDmgLow * critMultiplier
-        critDmgCLMax = critDmgHigh * critMultiplier
+        clearcastMultiplier = 11 / 10
+        spellDmgCLMin = spellDmgBaseLow * clearcastMultiplier
+        spellDmgCLMax = spellDmgBaseHigh * clearcastMultiplier
+        critDmgCLMin = critDmgLow * clearcastMultiplier
+        critDmgCLMax = critDmgHigh * clearcastMultiplier
         Dim returnstring As String
-        returnstring = ""
         returnstring = "Lava Burst Damage: " & spellDmgBaseLow & " - " & spellDmgBaseHigh & " (With CC up: " & spellDmgCLMin & " - " & spellDmgCLMax & ")" & vbNewLine
         returnstring = returnstring & "Lava Burst Crit Damage: " & critDmgLow & " - " & critDmgHigh & " (With CC up: " & critDmgCLMin & " - " & critDmgCLMax & ")" & vbNewLine
         Return returnstring
