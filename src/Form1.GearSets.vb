@@ -82,9 +82,9 @@ Partial Public Class Form1
     Private Sub SetLoadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetLoadButton.Click
         ' A name with no saved set, such as one just deleted, loads nothing.
         If SetCombo.Text <> "" And GearSetHash.Contains(SetCombo.Text) Then
-            ' loadDisable stays True while the combos and dictionaries are refilled. It is cleared
+            ' LoadDisable stays True while the combos and dictionaries are refilled. It is cleared
             ' only once every slot has its item, gem and enchant.
-            loadDisable = True
+            LoadDisable = True
             ' These are cleared first because every slot is put back with Add, not by assigning to
             ' an existing key.
             CurrentGems.Clear()
@@ -171,7 +171,7 @@ Partial Public Class Form1
             CurrentEnchants.Add("Finger2", (getEnchantInfo(EnchantSplit(14), 1)))
             CurrentEnchants.Add("Trinket1", (getEnchantInfo(EnchantSplit(15), 1)))
             CurrentEnchants.Add("Trinket2", (getEnchantInfo(EnchantSplit(16), 1)))
-            loadDisable = False
+            LoadDisable = False
             ' The recalculation starts only after the flag is cleared and all three collections
             ' are complete. updateRatings runs before the model, and the compare and gem boxes are
             ' refreshed from its results.
@@ -217,16 +217,16 @@ Partial Public Class Form1
     ''' spell is checked.
     ''' </summary>
     Private Function sanityCheck() As Boolean
-        Dim gogo = True
+        Dim canRun = True
 
         If FightLength.Text = "" Then
-            gogo = False
+            canRun = False
         End If
         If MobLevel.Text = "" Then
-            gogo = False
+            canRun = False
         End If
         If RaceSelect.Text = "" Then
-            gogo = False
+            canRun = False
         End If
         Dim ShouldDoSomeModelRun = False
         ' One checked spell is enough, so the chain stops at the first checked box.
@@ -243,9 +243,9 @@ Partial Public Class Form1
         End If
 
         If ShouldDoSomeModelRun = False Then
-            gogo = False
+            canRun = False
         End If
-        Return gogo
+        Return canRun
     End Function
 
     Public Sub preRunTasks()

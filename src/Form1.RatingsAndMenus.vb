@@ -321,10 +321,7 @@ Partial Public Class Form1
             AddMastRateInput = Math.Round(CDec(AddMastRate.Text))
         End If
 
-        Dim FlameTungDmg As Integer
-        Dim BaseGoLCrit As Decimal
-
-        Dim FlameTungModifier As Integer = 0
+        Dim FlameTongueModifier As Integer = 0
         Dim FlameTongueTemp As Integer = 0
         Dim TotemicWrathMult As Decimal
 
@@ -333,7 +330,7 @@ Partial Public Class Form1
             ' by 1.4.
             FlameTongueTemp = Math.Round(Variables.Spells("FLT85") * (1 + Talent_ElementalWeapons.Text / 5), 0)
             ' This 2 is added to the crit percent at the end, not to spell power.
-            If GoFTWCheckBox.Checked Then FlameTungModifier = 2
+            If GoFTWCheckBox.Checked Then FlameTongueModifier = 2
         End If
 
         TotemicWrathMult = 1
@@ -374,7 +371,7 @@ Partial Public Class Form1
         Dim tempRatings() As String
 
         Dim baseIntellect As Integer
-        Dim baseSpellPower As Decimal
+        Dim intellectCrit As Decimal
         Dim baseCrit As Decimal
 
         tempRatings = Split(Ratings("Crit85"), ",")
@@ -383,10 +380,10 @@ Partial Public Class Form1
         baseCrit = (CritFromGear + AddCritRateInput) / CDbl(tempRatings(0))
         ' This uses intellect before the MailSpecialization bonus. Intellect times the second
         ' Crit85 field plus a 2.2 base gives its crit percent.
-        baseSpellPower = (IntFromGear + baseIntellect) * CDbl(tempRatings(1)) + 2.2
+        intellectCrit = (IntFromGear + baseIntellect) * CDbl(tempRatings(1)) + 2.2
         ' Only the rating and intellect part is rounded to 2 places. The Flametongue 2 and the
         ' entered crit are added after rounding.
-        CritPercent.Text = Math.Round(baseCrit + baseSpellPower, 2) + FlameTungModifier + AddCritInput
+        CritPercent.Text = Math.Round(baseCrit + intellectCrit, 2) + FlameTongueModifier + AddCritInput
 
     End Sub
 #End Region
