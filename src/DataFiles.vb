@@ -284,7 +284,7 @@ Module DataFiles
                         ' saver leaves, is skipped. A repeated set name replaces the earlier entry
                         ' in GearSetHash. Like the current set, each is keyed without spaces.
                         For I As Integer = 6 To Lines.Count - 1
-                            Dim setstuff() As String = Split(Lines(I), ",")
+                            Dim setstuff() As String
                             If Lines(I) <> "" Then
                                 setstuff = Split(Lines(I).Replace(" ", ""), ",")
                                 GearSetHash(setstuff(0)) = Lines(I)
@@ -618,7 +618,6 @@ Module DataFiles
         End Try
     End Sub
     Sub loadEnchantData()
-        Dim cap As Integer = 0
         Try
             If System.IO.File.Exists("Data/enchants.data") Then
                 Dim data_lines As String() = System.IO.File.ReadAllLines("Data/enchants.data")

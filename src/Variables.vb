@@ -6,7 +6,7 @@ Public Module Variables
     
     Public charName As String = ""
     Public charRealm As String = ""
-    Public charZone As String = "'"
+    Public charZone As String = ""
     Public rawDamage As New ArrayList
     Public rawGear As New ArrayList
     Public rawTalents As String = ""
