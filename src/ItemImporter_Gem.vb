@@ -12,66 +12,65 @@ Public Class ItemImporter_Gem
             Dim AllItems As String() = Split(GemTextBox.Text, ";")
             Dim Item As String = ""
             Dim Result As String
-            Dim GDRA As String()
+            Dim Fields As String()
 
             For Each Item In AllItems
                 If IsNumeric(Item) Then
-                    Result = ""
-                    Result = CStr(Armory.parseGemFromWowhead(CInt(Item)))
+                    Result = Armory.parseGemFromWowhead(CInt(Item))
                     ' The record's fields are 0 id, 1 name, 2 colour code; the whole record is
                     ' stored under both keys, the name as name (id) where another gem holds it.
-                    GDRA = Split(Result, ";")
-                    If GemHash_Name(GDRA(1)) <> Result Then GDRA(1) &= " (" & GDRA(0) & ")"
+                    Fields = Split(Result, ";")
+                    If GemHash_Name(Fields(1)) <> Result Then Fields(1) &= " (" & Fields(0) & ")"
                     ' Both tables drop the old entry first, so re-importing an id replaces it.
                     If GemHash_Id.Contains(Item) Then
                         GemHash_Id.Remove(Item)
-                        GemHash_Name.Remove(GDRA(1))
+                        GemHash_Name.Remove(Fields(1))
                     End If
                     GemHash_Id.Add(Item, Result)
-                    GemHash_Name.Add(GDRA(1), Result)
+                    GemHash_Name.Add(Fields(1), Result)
 
                     ' Colour codes map to lists: 0, 3, 5 red; 1, 3, 4 blue; 2, 4, 5 yellow; 6 meta
                     ' only. Every other code also goes to prismatic, so code 3 shows in red, blue
                     ' and prismatic.
-                    If GDRA(2) = "0" Or GDRA(2) = "3" Or GDRA(2) = "5" Then
+                    If Fields(2) = "0" Or Fields(2) = "3" Or Fields(2) = "5" Then
                         ' A name already listed is added with its id, e.g. "Name (1234)", so
                         ' entries with the same name stay distinct.
-                        If Form1.DefRedGem.Items.Contains(GDRA(1)) Then
-                            Form1.DefRedGem.Items.Add(GDRA(1) & " (" & GDRA(0) & ")")
+                        If Form1.DefRedGem.Items.Contains(Fields(1)) Then
+                            Form1.DefRedGem.Items.Add(Fields(1) & " (" & Fields(0) & ")")
                         Else
-                            Form1.DefRedGem.Items.Add(GDRA(1))
+                            Form1.DefRedGem.Items.Add(Fields(1))
                         End If
                     End If
 
-                    If GDRA(2) = "1" Or GDRA(2) = "3" Or GDRA(2) = "4" Then
-                        If Form1.DefBlueGem.Items.Contains(GDRA(1)) Then
-                            Form1.DefBlueGem.Items.Add(GDRA(1) & " (" & GDRA(0) & ")")
+                    If Fields(2) = "1" Or Fields(2) = "3" Or Fields(2) = "4" Then
+                        If Form1.DefBlueGem.Items.Contains(Fields(1)) Then
+                            Form1.DefBlueGem.Items.Add(Fields(1) & " (" & Fields(0) & ")")
                         Else
-                            Form1.DefBlueGem.Items.Add(GDRA(1))
+                            Form1.DefBlueGem.Items.Add(Fields(1))
                         End If
                     End If
 
-                    If GDRA(2) = "2" Or GDRA(2) = "4" Or GDRA(2) = "5" Then
-                        If Form1.DefYellowGem.Items.Contains(GDRA(1)) Then
-                            Form1.DefYellowGem.Items.Add(GDRA(1) & " (" & GDRA(0) & ")")
+                    If Fields(2) = "2" Or Fields(2) = "4" Or Fields(2) = "5" Then
+                        If Form1.DefYellowGem.Items.Contains(Fields(1)) Then
+                            Form1.DefYellowGem.Items.Add(Fields(1) & " (" & Fields(0) & ")")
                         Else
-                            Form1.DefYellowGem.Items.Add(GDRA(1))
+                            Form1.DefYellowGem.Items.Add(Fields(1))
                         End If
                     End If
 
-                    If GDRA(2) = "6" Then
-                        If Form1.DefMetaGem.Items.Contains(GDRA(1)) Then
-                            Form1.DefMetaGem.Items.Add(GDRA(1) & " (" & GDRA(0) & ")")
+                    If Fields(2) = "6" Then
+                        If Form1.DefMetaGem.Items.Contains(Fields(1)) Then
+                            Form1.DefMetaGem.Items.Add(Fields(1) & " (" & Fields(0) & ")")
                         Else
-                            Form1.DefMetaGem.Items.Add(GDRA(1))
+                            Form1.DefMetaGem.Items.Add(Fields(1))
                         End If
                     End If
 
-                    If Not GDRA(2) = "6" Then
-                        If Form1.DefPrisGem.Items.Contains(GDRA(1)) Then
-                            Form1.DefPrisGem.Items.Add(GDRA(1) & " (" & GDRA(0) & ")")
+                    If Not Fields(2) = "6" Then
+                        If Form1.DefPrisGem.Items.Contains(Fields(1)) Then
+                            Form1.DefPrisGem.Items.Add(Fields(1) & " (" & Fields(0) & ")")
                         Else
-                            Form1.DefPrisGem.Items.Add(GDRA(1))
+                            Form1.DefPrisGem.Items.Add(Fields(1))
                         End If
                     End If
                 End If
@@ -88,19 +87,17 @@ Public Class ItemImporter_Gem
         ' The loop walks a copy because the lookups change GemHash_Name; changing a Hashtable
         ' while enumerating it throws.
         Dim Temp As Hashtable = GemHash_Name.Clone
-        Dim TempLi As IDictionaryEnumerator = Temp.GetEnumerator
+        Dim Entries As IDictionaryEnumerator = Temp.GetEnumerator
         Dim CurrentItem As Object
         Dim vsplit As String()
-        Dim strItemInfo As String
-        While TempLi.MoveNext
-            CurrentItem = TempLi.Current
+        While Entries.MoveNext
+            CurrentItem = Entries.Current
             vsplit = Split(CurrentItem.value, ";")
             Form1.TextBox1.AppendText("Attempting to reimport: " & vsplit(1) & " (ID:" & vsplit(0) & ")...")
-            strItemInfo = ""
             Try
                 ' The lookup replaces the entry, so a failed lookup leaves it in place as the log
                 ' says.
-                strItemInfo = Armory.parseGemFromWowhead(CInt(vsplit(0)))
+                Armory.parseGemFromWowhead(CInt(vsplit(0)))
                 Form1.TextBox1.AppendText("Done." & vbCrLf)
             Catch ex As Exception
                 Form1.TextBox1.AppendText("Failed.  Preserving existing item." & vbCrLf)
