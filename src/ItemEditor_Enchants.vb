@@ -7,7 +7,7 @@ Public Class ItemEditor_Enchants
     ''' <summary>
     ''' Filled on Shown rather than Load, so the list is built after the form is displayed.
     ''' </summary>
-    Private Sub ItemEditor_Gems_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub ItemEditor_Enchants_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         '   populate the combo box with enchant data
         processComboBox()
     End Sub
@@ -19,10 +19,10 @@ Public Class ItemEditor_Enchants
     ''' </summary>
     Private Sub EnchantComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles EnchantComboBox.SelectedIndexChanged
         '   get the enchant name from the selected entry
-        Dim id() As String = Split(EnchantComboBox.Text, " ; ")
+        Dim nameParts() As String = Split(EnchantComboBox.Text, " ; ")
 
         '   retrieve the enchant properties from the enchant hash
-        Dim properties() As String = Split(EnchantHash_Name(id(0)), ";")
+        Dim properties() As String = Split(EnchantHash_Name(nameParts(0)), ";")
 
         '   populate the form with the data
         IDTextBox.Text = properties(0)
@@ -50,27 +50,27 @@ Public Class ItemEditor_Enchants
 
         Try
             '   get the currently selected enchant
-            Dim id() As String = Split(EnchantComboBox.Text, " ; ")
+            Dim nameParts() As String = Split(EnchantComboBox.Text, " ; ")
 
             '   get the new slot code
-            Dim newColorCode As String = getSlotID(SlotTextBox.Text)
+            Dim newSlotCode As String = getSlotID(SlotTextBox.Text)
 
             '   generate the new enchant data
-            Dim gemData As String = IDTextBox.Text & ";" & NameTextBox.Text & ";" & newColorCode & ";" & SpDmgTextBox.Text & ";" & CritTextBox.Text & ";" & HitTextBox.Text & ";" & HasteTextBox.Text & ";" & IntTextBox.Text & ";" & StamTextBox.Text & ";" & SpiTextBox.Text & ";" & MastTextBox.Text
+            Dim enchantData As String = IDTextBox.Text & ";" & NameTextBox.Text & ";" & newSlotCode & ";" & SpDmgTextBox.Text & ";" & CritTextBox.Text & ";" & HitTextBox.Text & ";" & HasteTextBox.Text & ";" & IntTextBox.Text & ";" & StamTextBox.Text & ";" & SpiTextBox.Text & ";" & MastTextBox.Text
 
             '   reorder the hashes
-            EnchantHash_Name.Remove(id(0))
+            EnchantHash_Name.Remove(nameParts(0))
             ' The old name is removed before the new one is added so that saving with an unchanged
             ' name still works. A name that another enchant holds is stored as name (id), as the
             ' loader does.
             If EnchantHash_Name.Contains(NameTextBox.Text) Then
-                EnchantHash_Name.Add(NameTextBox.Text & " (" & IDTextBox.Text & ")", gemData)
+                EnchantHash_Name.Add(NameTextBox.Text & " (" & IDTextBox.Text & ")", enchantData)
             Else
-                EnchantHash_Name.Add(NameTextBox.Text, gemData)
+                EnchantHash_Name.Add(NameTextBox.Text, enchantData)
             End If
             ' The ID box is read-only, so this key stays fixed. Assigning through Item replaces
             ' the existing record instead of adding a second one.
-            EnchantHash_Id.Item(IDTextBox.Text) = gemData
+            EnchantHash_Id.Item(IDTextBox.Text) = enchantData
 
             '   write the data to disk
             Dim tw As New IO.StreamWriter("Data/enchants.data", False)

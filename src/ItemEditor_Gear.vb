@@ -95,7 +95,7 @@ Public Class ItemEditor_Gear
             AllItemsArray_Name(ItemComboBox.Text & postfix) = itemData
             AllItemsArray_Id(prefix & IDTextBox.Text) = itemData
 
-            Dim tmpHash As New Hashtable
+            Dim tmpHash As Hashtable
             tmpHash = ItemComparison.getHashTable(SlotCombo.Text)
             tmpHash(prefix & IDTextBox.Text) = itemData
 

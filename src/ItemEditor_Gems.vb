@@ -8,21 +8,21 @@ Public Class ItemEditor_Gems
 
     Private Sub GemComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GemComboBox.SelectedIndexChanged
         Dim temp As String
-        Dim play() As String
+        Dim gemFields() As String
         ' A record is one semicolon-separated line with at least 11 fields; a shorter one makes
-        ' the play() lookups below throw.
+        ' the gemFields() lookups below throw.
         temp = GemHash_Name.Item(GemComboBox.Text)
-        play = Split(temp, ";")
-        IDTextBox.Text = play(0)
-        ColorCombo.Text = getGemColor(play(2))
-        SpDmgTextBox.Text = play(3)
-        CritTextBox.Text = play(4)
-        HitTextBox.Text = play(5)
-        HasteTextBox.Text = play(6)
-        IntTextBox.Text = play(7)
-        StamTextBox.Text = play(8)
-        SpiTextBox.Text = play(9)
-        MasteryTextBox.Text = play(10)
+        gemFields = Split(temp, ";")
+        IDTextBox.Text = gemFields(0)
+        ColorCombo.Text = getGemColor(gemFields(2))
+        SpDmgTextBox.Text = gemFields(3)
+        CritTextBox.Text = gemFields(4)
+        HitTextBox.Text = gemFields(5)
+        HasteTextBox.Text = gemFields(6)
+        IntTextBox.Text = gemFields(7)
+        StamTextBox.Text = gemFields(8)
+        SpiTextBox.Text = gemFields(9)
+        MasteryTextBox.Text = gemFields(10)
     End Sub
 
     Private Sub GemEditSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GemEditSaveButton.Click

@@ -68,8 +68,8 @@ Public Class ItemEditor_Sockets
 
                 ' The file is rebuilt from the id dictionary, with one record per line and empty
                 ' records skipped. False overwrites the file instead of appending.
-                For Each objIsEnchant In SocketBonus_Id
-                    If objIsEnchant.value <> "" Then writer.WriteLine(objIsEnchant.value)
+                For Each entry In SocketBonus_Id
+                    If entry.value <> "" Then writer.WriteLine(entry.value)
                 Next
                 writer.Close()
 
@@ -98,8 +98,8 @@ Public Class ItemEditor_Sockets
             writer = New StreamWriter("Data/socketbonus.data", False)
 
             ' The file is rebuilt from the remaining id entries, as Save does.
-            For Each objIsEnchant In SocketBonus_Id
-                writer.WriteLine(objIsEnchant.Value)
+            For Each entry In SocketBonus_Id
+                writer.WriteLine(entry.Value)
             Next
             writer.Close()
 
