@@ -4,7 +4,7 @@ Public Class EnchantSelector
     Private slot As String = ""
 
     Private Sub EnchantSelector_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        ' The caller must set enchantWindow first; "EnchButtHead" gives slot "Head".
+        ' The caller must set enchantWindow first; "HeadEnchButt" gives slot "Head".
         slot = Replace(enchantWindow, "EnchButt", "")
         Me.Text = slot & " Enchant Selection"
         EnchantCombo.Items.Add("None")

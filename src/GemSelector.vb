@@ -2,8 +2,8 @@ Public Class GemSelector
     Public gemwindow As String = "" 'hold the name of the button that was clicked
     Dim slot As String = ""
 
-    Private Sub GemSelecter_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        ' The button name minus "GemButt" is the gear slot, e.g. "GemButtWaist" gives "Waist"; it
+    Private Sub GemSelector_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' The button name minus "GemButt" is the gear slot, e.g. "WaistGemButt" gives "Waist"; it
         ' keys CurrentGear, CurrentGems and CurrentEnchants.
         slot = Replace(gemwindow, "GemButt", "")
         Me.Text = slot & " Gem Selection"
@@ -181,15 +181,13 @@ Public Class GemSelector
         Dim Stam As String = ""
         Dim temp As String = ""
 
-        Dim arr2() As String = gem
-
         ' Fields 3 to 8 of a gem entry are SP, Crit, Hit, Haste, Int and Stam.
-        SP = arr2(3)
-        Crit = arr2(4)
-        Hit = arr2(5)
-        Haste = arr2(6)
-        Int = arr2(7)
-        Stam = arr2(8)
+        SP = gem(3)
+        Crit = gem(4)
+        Hit = gem(5)
+        Haste = gem(6)
+        Int = gem(7)
+        Stam = gem(8)
 
 
         ' Empty and zero stats are left out, e.g. SP 12 and Hit 10 give " (SP: 12 Hit: 10)". A gem
@@ -239,8 +237,7 @@ Public Class GemSelector
         Dim stringofbonus As String = ""
         If (bonus <> "" And bonus <> "0") Then
             ' Field 2 of a SocketBonus_Id entry is the bonus text.
-            Dim sgemlist As String = Split(SocketBonus_Id.Item(bonus), ";")(2)
-            stringofbonus = sgemlist
+            stringofbonus = Split(SocketBonus_Id.Item(bonus), ";")(2)
         End If
         Return stringofbonus
     End Function
@@ -256,41 +253,41 @@ Public Class GemSelector
         ' of their gem.
         Dim failed As Integer = 0
         Dim fields As String() = Split(CurrentGear.Item(slot), ";")
-        Dim gem1 As String = fields(5)
-        Dim gem2 As String = fields(6)
-        Dim gem3 As String = fields(7)
+        Dim socket0 As String = fields(5)
+        Dim socket1 As String = fields(6)
+        Dim socket2 As String = fields(7)
 
-        If (gem1 <> "" And Gem0Combo.Text <> "None" And Gem0Combo.Text <> "") Then
+        If (socket0 <> "" And Gem0Combo.Text <> "None" And Gem0Combo.Text <> "") Then
             Dim arr1 As String() = Split(Gem0Combo.Text, " (")
             Dim arr2 As String() = Split(GemHash_Name(arr1(0)), ";")
             ' Same colour table as populateDropDown, so a gem that matching would offer for this
             ' socket never fails here.
-            If (gem1 = 2 And (arr2(2) <> "0" And arr2(2) <> "5" And arr2(2) <> "3")) Then
+            If (socket0 = 2 And (arr2(2) <> "0" And arr2(2) <> "5" And arr2(2) <> "3")) Then
                 failed = 1
             End If
-            If (gem1 = 4 And (arr2(2) <> "2" And arr2(2) <> "5" And arr2(2) <> "4")) Then
+            If (socket0 = 4 And (arr2(2) <> "2" And arr2(2) <> "5" And arr2(2) <> "4")) Then
                 failed = 1
             End If
-            If (gem1 = 8 And (arr2(2) <> "1" And arr2(2) <> "4" And arr2(2) <> "3")) Then
+            If (socket0 = 8 And (arr2(2) <> "1" And arr2(2) <> "4" And arr2(2) <> "3")) Then
                 failed = 1
             End If
         ElseIf (Gem0Combo.Text = "None" Or Gem0Combo.Text = "") Then
             'socket must be empty...failed socket bonus
-            If (Gem0Combo.Enabled = True And gem1 <> 1 And Gem0Label.Text <> "Prismatic Gem:") Then
+            If (Gem0Combo.Enabled = True And socket0 <> 1 And Gem0Label.Text <> "Prismatic Gem:") Then
                 failed = 1
             End If
         End If
 
-        If (gem2 <> "" And Gem1Combo.Text <> "None" And Gem1Combo.Text <> "") Then
+        If (socket1 <> "" And Gem1Combo.Text <> "None" And Gem1Combo.Text <> "") Then
             Dim arr1 As String() = Split(Gem1Combo.Text, " (")
             Dim arr2 As String() = Split(GemHash_Name(arr1(0)), ";")
-            If (gem2 = 2 And (arr2(2) <> "0" And arr2(2) <> "5" And arr2(2) <> "3")) Then
+            If (socket1 = 2 And (arr2(2) <> "0" And arr2(2) <> "5" And arr2(2) <> "3")) Then
                 failed = 1
             End If
-            If (gem2 = 4 And (arr2(2) <> "2" And arr2(2) <> "5" And arr2(2) <> "4")) Then
+            If (socket1 = 4 And (arr2(2) <> "2" And arr2(2) <> "5" And arr2(2) <> "4")) Then
                 failed = 1
             End If
-            If (gem2 = 8 And (arr2(2) <> "1" And arr2(2) <> "4" And arr2(2) <> "3")) Then
+            If (socket1 = 8 And (arr2(2) <> "1" And arr2(2) <> "4" And arr2(2) <> "3")) Then
                 failed = 1
             End If
         ElseIf (Gem1Combo.Text = "None" Or Gem1Combo.Text = "") Then
@@ -300,16 +297,16 @@ Public Class GemSelector
             End If
         End If
 
-        If (gem3 <> "" And Gem2Combo.Text <> "None" And Gem2Combo.Text <> "") Then
+        If (socket2 <> "" And Gem2Combo.Text <> "None" And Gem2Combo.Text <> "") Then
             Dim arr1 As String() = Split(Gem2Combo.Text, " (")
             Dim arr2 As String() = Split(GemHash_Name(arr1(0)), ";")
-            If (gem3 = 2 And (arr2(2) <> "0" And arr2(2) <> "5" And arr2(2) <> "3")) Then
+            If (socket2 = 2 And (arr2(2) <> "0" And arr2(2) <> "5" And arr2(2) <> "3")) Then
                 failed = 1
             End If
-            If (gem3 = 4 And (arr2(2) <> "2" And arr2(2) <> "5" And arr2(2) <> "4")) Then
+            If (socket2 = 4 And (arr2(2) <> "2" And arr2(2) <> "5" And arr2(2) <> "4")) Then
                 failed = 1
             End If
-            If (gem3 = 8 And (arr2(2) <> "1" And arr2(2) <> "4" And arr2(2) <> "3")) Then
+            If (socket2 = 8 And (arr2(2) <> "1" And arr2(2) <> "4" And arr2(2) <> "3")) Then
                 failed = 1
             End If
         ElseIf (Gem2Combo.Text = "None" Or Gem2Combo.Text = "") Then

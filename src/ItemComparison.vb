@@ -15,12 +15,12 @@ Public Class ItemComparison
             ' Clear data gridview
             Me.DGV.Rows.Clear()
             ' Variable for storing the current Slot
-            Dim currentItem As String = SlotCombo.Text
+            Dim currentSlot As String = SlotCombo.Text
             ' Variable for what item the slot currently contains.
-            Dim currentGearItem As String = CurrentGear(currentItem)
+            Dim currentGearItem As String = CurrentGear(currentSlot)
             ' Saved before the loop overwrites this slot, and written back once all candidates
             ' have run.
-            Dim currentGemItem As String = CurrentGems(currentItem)
+            Dim currentGemItem As String = CurrentGems(currentSlot)
 
             Call processGearInfo()
             Call Form1.updateRatings()
@@ -33,46 +33,46 @@ Public Class ItemComparison
             Dim dpsComparison As Integer
             Dim diffVal As Integer
             ' Collect all item's for the slot that is selected.
-            Dim TmpArr As New Hashtable
+            Dim slotItems As Hashtable
 
             ' Finger1/Finger2 and Trinket1/Trinket2 share one table, so both slots list the same
             ' candidates. Hashtable order is not defined, so rows come out in no fixed order.
-            TmpArr = getHashTable(currentItem)
+            slotItems = getHashTable(currentSlot)
             ' Iterate over each Item in the collection
-            For Each objItem As DictionaryEntry In TmpArr
+            For Each objItem As DictionaryEntry In slotItems
                 ' Skip running the comparison on the currently equiped item
                 If objItem.Value <> currentGearItem Then
                     ' Set the id of the item being modeled to objItem.Value
-                    CurrentGear.Item(currentItem) = objItem.Value
+                    CurrentGear.Item(currentSlot) = objItem.Value
                     ' Set gems
-                    Dim gemCombo As String = "0"
-                    Dim gem1Combo As String = "0"
-                    Dim gem2Combo As String = "0"
+                    Dim gem0Id As String = "0"
+                    Dim gem1Id As String = "0"
+                    Dim gem2Id As String = "0"
                     ' Item records are split on ";". Fields 5 to 7 hold socket colour codes, so a
                     ' record needs at least 8 fields here and 17 further down.
-                    Dim tmpGem() As String = Split(objItem.Value, ";")
-                    If tmpGem(5) <> "0" Or tmpGem(5) <> "" Then
-                        gemCombo = getGem(tmpGem(5))
+                    Dim itemFields() As String = Split(objItem.Value, ";")
+                    If itemFields(5) <> "0" Or itemFields(5) <> "" Then
+                        gem0Id = getGem(itemFields(5))
                     End If
-                    If tmpGem(6) <> "0" Or tmpGem(6) <> "" Then
-                        gem1Combo = getGem(tmpGem(6))
+                    If itemFields(6) <> "0" Or itemFields(6) <> "" Then
+                        gem1Id = getGem(itemFields(6))
                     End If
-                    If tmpGem(7) <> "0" Or tmpGem(7) <> "" Then
-                        gem2Combo = getGem(tmpGem(7))
+                    If itemFields(7) <> "0" Or itemFields(7) <> "" Then
+                        gem2Id = getGem(itemFields(7))
                     End If
-                    CurrentGems.Item(currentItem) = gemCombo & ";" & gem1Combo & ";" & gem2Combo
+                    CurrentGems.Item(currentSlot) = gem0Id & ";" & gem1Id & ";" & gem2Id
 
                     ' Waist Buckle
-                    If currentItem = "Waist" And CurrentEnchants("Waist") = "1230012" Then
+                    If currentSlot = "Waist" And CurrentEnchants("Waist") = "1230012" Then
                         ' Check which slot is currently open.
-                        If tmpGem(5) = "0" Or tmpGem(5) = "" Then
-                            gemCombo = getGem("99")
-                        ElseIf tmpGem(6) = "0" Or tmpGem(6) = "" Then
-                            gem1Combo = getGem("99")
-                        ElseIf tmpGem(7) = "0" Or tmpGem(7) = "" Then
-                            gem2Combo = getGem("99")
+                        If itemFields(5) = "0" Or itemFields(5) = "" Then
+                            gem0Id = getGem("99")
+                        ElseIf itemFields(6) = "0" Or itemFields(6) = "" Then
+                            gem1Id = getGem("99")
+                        ElseIf itemFields(7) = "0" Or itemFields(7) = "" Then
+                            gem2Id = getGem("99")
                         End If
-                        CurrentGems.Item(currentItem) = gemCombo & ";" & gem1Combo & ";" & gem2Combo
+                        CurrentGems.Item(currentSlot) = gem0Id & ";" & gem1Id & ";" & gem2Id
                     End If
                     Call processGearInfo()
                     ' Update just the player gear on the UI and run the character sheet - we want to get all data we can from the API without running the model
@@ -94,43 +94,42 @@ Public Class ItemComparison
                         Dim diffHaste As Integer = 0
                         Dim diffHit As Integer = 0
                         Dim diffMastery As Integer = 0
-                        Dim diffStamina As Integer = 0
+                        Dim diffSP As Integer = 0
                         ' Fields used are 2 name, 9 Int, 11 Spirit, 12 Hit, 13 Crit, 14 Haste, 15
-                        ' (shown under SP) and 16 Mastery. An empty field shows as 0.
-                        Dim tmpArr1() As String = Split(objItem.Value, ";")
-                        If tmpArr1(9) <> "" Then
-                            diffInt = tmpArr1(9)
+                        ' SP and 16 Mastery. An empty field shows as 0.
+                        If itemFields(9) <> "" Then
+                            diffInt = itemFields(9)
                         End If
-                        If tmpArr1(11) <> "" Then
-                            diffSpi = tmpArr1(11)
+                        If itemFields(11) <> "" Then
+                            diffSpi = itemFields(11)
                         End If
-                        If tmpArr1(13) <> "" Then
-                            diffCrit = tmpArr1(13)
+                        If itemFields(13) <> "" Then
+                            diffCrit = itemFields(13)
                         End If
-                        If tmpArr1(14) <> "" Then
-                            diffHaste = tmpArr1(14)
+                        If itemFields(14) <> "" Then
+                            diffHaste = itemFields(14)
                         End If
-                        If tmpArr1(12) <> "" Then
-                            diffHit = tmpArr1(12)
+                        If itemFields(12) <> "" Then
+                            diffHit = itemFields(12)
                         End If
-                        If tmpArr1(16) <> "" Then
-                            diffMastery = tmpArr1(16)
+                        If itemFields(16) <> "" Then
+                            diffMastery = itemFields(16)
                         End If
-                        If tmpArr1(15) <> "" Then
-                            diffStamina = tmpArr1(15)
+                        If itemFields(15) <> "" Then
+                            diffSP = itemFields(15)
                         End If
                         ' The stat columns hold the candidate's own values, not differences from
                         ' the equipped item. The argument order must match the grid's column
                         ' order.
-                        DGV.Rows.Add(tmpArr1(2), diffVal, diffInt, diffSpi, diffCrit, diffHaste, diffHit, diffMastery, diffStamina)
+                        DGV.Rows.Add(itemFields(2), diffVal, diffInt, diffSpi, diffCrit, diffHaste, diffHit, diffMastery, diffSP)
                     End If
                 End If
             Next
             ' Once all of the models have ran, then we want to restore the item that the player has equipped.  It's quicker than running an uneeded model run.
-            CurrentGear.Item(currentItem) = currentGearItem
+            CurrentGear.Item(currentSlot) = currentGearItem
             ' Gear and gems are restored without a final model run, so the grid keeps the
             ' comparison figures.
-            CurrentGems.Item(currentItem) = currentGemItem
+            CurrentGems.Item(currentSlot) = currentGemItem
             ' Update items as quickly as possible.  It's not needed to end with a full model because the numbers are already gathered.  This isn't essentially needed, but why not make
             ' the player equip up right quickly?
             Call processGearInfo()
