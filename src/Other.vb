@@ -363,16 +363,16 @@ Public Module Other
                     End If
                     Spells.doFlameShock(missChance, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, FlameShockActive, eleOathBonus, FSSpells(0), FSSpells(1))
                     FSAppliedTime = TimePassed
-                    ShockLockoutEnd = TimePassed + 6
+                    ShockLockoutEnd = TimePassed + ShockCooldown
                     ' Instants hold the caster for the global cooldown plus instant latency. Hard
                     ' casts below split this: damage lands at castCompleteTime, while the next
                     ' choice waits for the cast time plus normal latency.
                     nextActionTime = GCDcastTime + StoredInstantLatency + TimePassed
-                ElseIf ESCheck = 1 And FulmCharge >= StoredFulmCharge And ShockLockoutEnd <= TimePassed And (ESLastCast = 0 Or ESLastCast + 6 <= TimePassed) And (FSCheck = 0 Or FlameShockActive = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= TimePassed) Then
+                ElseIf ESCheck = 1 And FulmCharge >= StoredFulmCharge And ShockLockoutEnd <= TimePassed And (ESLastCast = 0 Or ESLastCast + ShockCooldown <= TimePassed) And (FSCheck = 0 Or FlameShockActive = 1 And FSAppliedTime + StoredFSDoTTime - 6 >= TimePassed) Then
                     rawDamage.Add("99,Earth Shock," & TimePassed)
                     Spells.doEarthShock(missChance, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, ESSpells(0), ESSpells(1))
                     ESLastCast = TimePassed
-                    ShockLockoutEnd = TimePassed + 6
+                    ShockLockoutEnd = TimePassed + ShockCooldown
                     nextActionTime = GCDcastTime + StoredInstantLatency + TimePassed
                     If TalentsHash("Fulmination") = 1 Then
                         Spells.doFulmination(missChance, TimePassed, clearcastingvalue, clearcastingstate, clearcastingstart, eleOathBonus, FulmSpells(0), FulmSpells(1), FulmCharge, RollingThunderstart)
