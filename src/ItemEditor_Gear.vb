@@ -265,8 +265,7 @@ Public Class ItemEditor_Gear
         End If
 
         ItemComboBox.Items.Clear()
-        For Each Item_Row In AllItemsArray_Name
-            Dim Item As DictionaryEntry = Item_Row
+        For Each Item As DictionaryEntry In AllItemsArray_Name
             If slotId <> "" Then
                 Dim rowData As String() = Split(Item.Value, ";")
                 If rowData(0) = slotId Then
@@ -282,8 +281,7 @@ Public Class ItemEditor_Gear
         ItemComboBox.Text = ""
 
         BonusCombo.Items.Clear()
-        For Each Bonus_Row In SocketBonus_Name
-            Dim Bonus As DictionaryEntry = Bonus_Row
+        For Each Bonus As DictionaryEntry In SocketBonus_Name
             BonusCombo.Items.Add(Bonus.Key)
         Next
         BonusCombo.Sorted = True
